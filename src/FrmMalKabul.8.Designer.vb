@@ -1,0 +1,4 @@
+Partial Class FrmMalKabul
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
