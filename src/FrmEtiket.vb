@@ -106,8 +106,8 @@ Public Class FrmEtiket
             Dim xrptv2024 = New XtraReport1
             xrptv2024.DataSource = Nothing
 
-            If My.Computer.FileSystem.FileExists(Islemler.Path.DizaynPath & "\" & DizaynName) Then
-                xrptv2024.LoadLayout(Islemler.Path.DizaynPath & "\" & DizaynName)
+            If My.Computer.FileSystem.FileExists(Path.Combine(Islemler.Path.DizaynPath, DizaynName)) Then
+                xrptv2024.LoadLayout(Path.Combine(Islemler.Path.DizaynPath, DizaynName))
             Else
                 xrptv2024.CreateDocument()
             End If

@@ -92,7 +92,7 @@ Partial Public Class FrmMalKabul
             Dim Komut As New SqlClient.SqlCommand
             Komut.Connection = Baglan
             Dim Kaynak As String = ""
-            Dim ManageUrt As New Obredex.Data.TTech.Manage.ManageUretim(Komut, Islemler.MasterName, Islemler.KulKod, Islemler.SirketName)
+            Dim ManageUrt As New Obredex.Data.Eta.Manage.ManageUretim(Komut, Islemler.MasterName, Islemler.KulKod, Islemler.SirketName)
             ' SONRAKIDEPO takes the warehouse of the linked work-order line. Without one, it falls
             ' back to the newest request line for the same stock that still has an outstanding
             ' quantity (requested minus the summed issues in Cikislar is greater than zero).

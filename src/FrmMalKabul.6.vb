@@ -1,16 +1,16 @@
-Imports TfonCommon.Tfon.Enums.Contacts
-Imports TfonCommon.Tfon.Enums.Design
-Imports TfonCommon.Tfon.Editors
-Imports TfonCommon.Tfon.Enums.Eta
-Imports TfonCommon.Tfon.Enums
-Imports TfonCommon.Tfon.Params
-Imports TfonComponents.Edits
-Imports TfonForms
+Imports ObredexCommon.Obredex.Enums.Contacts
+Imports ObredexCommon.Obredex.Enums.Design
+Imports ObredexCommon.Obredex.Editors
+Imports ObredexCommon.Obredex.Enums.Eta
+Imports ObredexCommon.Obredex.Enums
+Imports ObredexCommon.Obredex.Params
+Imports ObredexComponents.Edits
+Imports ObredexForms
 Imports System.Data.SqlClient
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.Utils.Menu
-Imports Tfon = TfonCommon.Tfon
+Imports Tfon = ObredexCommon.Obredex
 Imports System.Drawing.Text
 Partial Public Class FrmMalKabul
     Inherits DevExpress.XtraEditors.XtraForm
@@ -236,7 +236,7 @@ Partial Public Class FrmMalKabul
             Me.GridColumn20.ColumnEdit = Me.RepositoryItemMemoEdit1
             Me.GridColumn13.ColumnEdit = Me.RepositoryItemMemoEdit1
             ' Layouts of both grids are saved and restored per user under this form's name.
-            Dim SaveRestoreView2 As New Tfon.Editors.SaveRestore(TfonCommon.Islemler.LayoutPath, TfonCommon.Islemler.KulKod)
+            Dim SaveRestoreView2 As New Tfon.Editors.SaveRestore(ObredexCommon.Islemler.LayoutPath, ObredexCommon.Islemler.KulKod)
             SaveRestoreView2.EventObject(Me.GridViewBekleyenSiparis, Me.Name)
 
             SaveRestoreView2.EventObject(Me.GridViewTeslimAlinan, Me.Name)

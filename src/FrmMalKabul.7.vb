@@ -10,9 +10,9 @@ Partial Public Class FrmMalKabul
     Inherits XtraForm
 
     ''' <summary>
-    ''' There is no Handles clause, so this runs only if it is attached with AddHandler.
+    ''' Applies the modern design when the form is shown.
     ''' </summary>
-    Private Sub FrmMalKabul_ModernDesignShown(sender As Object, e As EventArgs)
+    Private Sub FrmMalKabul_ModernDesignShown(sender As Object, e As EventArgs) Handles Me.Shown
         ApplyModernErpDesign()
     End Sub
 

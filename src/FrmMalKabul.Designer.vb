@@ -11,7 +11,7 @@ Partial Class FrmMalKabul
 
 #End Region
 
-    Public Msg As Editors.Messages
+    Public Msg As New Editors.Messages(If(ObredexCommon.Islemler.ApplicationName, Application.ProductName))
     Dim con As ObredexCommon.Obredex.Convert
     Dim Miktarbekle As Boolean
 

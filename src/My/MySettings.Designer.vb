@@ -59,5 +59,72 @@ Namespace My
                 Return CType(Me("Dokunmatik"),Boolean)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ETA_MASTER")>  _
+        Public ReadOnly Property MasterName() As String
+            Get
+                Return CType(Me("MasterName"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ADMIN")>  _
+        Public ReadOnly Property KulKod() As String
+            Get
+                Return CType(Me("KulKod"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Eta")>  _
+        Public ReadOnly Property Uygulama() As String
+            Get
+                Return CType(Me("Uygulama"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Layout")>  _
+        Public ReadOnly Property LayoutPath() As String
+            Get
+                Return CType(Me("LayoutPath"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Dizayn")>  _
+        Public ReadOnly Property DizaynPath() As String
+            Get
+                Return CType(Me("DizaynPath"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Sertifika")>  _
+        Public ReadOnly Property KaliteSertifikaPath() As String
+            Get
+                Return CType(Me("KaliteSertifikaPath"),String)
+            End Get
+        End Property
     End Class
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.GarriNia.My.MySettings
+            Get
+                Return Global.GarriNia.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

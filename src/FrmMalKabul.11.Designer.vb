@@ -1,4 +1,0 @@
-Partial Class FrmMalKabul
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

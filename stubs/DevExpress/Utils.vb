@@ -1,0 +1,369 @@
+' Stand-in for DevExpress Utils, Data and LookAndFeel: appearances, format settings, enums, SVG images, skin colours.
+Imports System.Globalization
+Imports System.Xml
+
+Namespace Utils
+    Public Enum FormatType
+        None
+        Numeric
+        DateTime
+        Custom
+    End Enum
+
+    Public Enum HorzAlignment
+        [Default]
+        Near
+        Center
+        Far
+    End Enum
+
+    Public Enum VertAlignment
+        [Default]
+        Top
+        Center
+        Bottom
+    End Enum
+
+    Public Enum DefaultBoolean
+        [True]
+        [False]
+        [Default]
+    End Enum
+
+    Public Enum ToolTipAnchor
+        [Default]
+        [Object]
+        Cursor
+    End Enum
+
+    ''' <summary>A key combination that triggers an editor button.</summary>
+    Public Class KeyShortcut
+        Public ReadOnly Property Key As Keys
+
+        Public Sub New(key As Keys)
+            Me.Key = key
+        End Sub
+    End Class
+
+    ''' <summary>Types that layout files may name; kept for the report loader.</summary>
+    Public NotInheritable Class DeserializationSettings
+        Friend Shared ReadOnly Trusted As New HashSet(Of Type)
+
+        Public Shared Sub RegisterTrustedClass(t As Type)
+            Trusted.Add(t)
+        End Sub
+    End Class
+
+    ''' <summary>How a value is turned into text: a .NET format string for numbers or dates.</summary>
+    Public Class FormatInfo
+        Public Property FormatType As FormatType
+        Public Property FormatString As String = ""
+
+        Friend Function Format(value As Object) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            If FormatType = FormatType.None OrElse String.IsNullOrEmpty(FormatString) Then Return Convert.ToString(value)
+            Try
+                If FormatString.Contains("{0") Then Return String.Format(FormatString, value)
+                If FormatType = FormatType.Numeric AndAlso Not TypeOf value Is IFormattable Then value = Convert.ToDecimal(value)
+                Dim f = TryCast(value, IFormattable)
+                If f IsNot Nothing Then Return f.ToString(FormatString, CultureInfo.CurrentCulture)
+            Catch ex As FormatException
+            Catch ex As InvalidCastException
+            End Try
+            Return Convert.ToString(value)
+        End Function
+    End Class
+
+    ''' <summary>Which appearance values are in force.</summary>
+    Public Class AppearanceOptions
+        Private ReadOnly Owner As AppearanceObject
+        Private _useBackColor, _useForeColor, _useFont, _useTextOptions As Boolean
+
+        Friend Sub New(owner As AppearanceObject)
+            Me.Owner = owner
+        End Sub
+
+        Public Property UseBackColor As Boolean
+            Get
+                Return _useBackColor
+            End Get
+            Set(value As Boolean)
+                _useBackColor = value
+                Owner.OnChanged()
+            End Set
+        End Property
+
+        Public Property UseForeColor As Boolean
+            Get
+                Return _useForeColor
+            End Get
+            Set(value As Boolean)
+                _useForeColor = value
+                Owner.OnChanged()
+            End Set
+        End Property
+
+        Public Property UseFont As Boolean
+            Get
+                Return _useFont
+            End Get
+            Set(value As Boolean)
+                _useFont = value
+                Owner.OnChanged()
+            End Set
+        End Property
+
+        Public Property UseTextOptions As Boolean
+            Get
+                Return _useTextOptions
+            End Get
+            Set(value As Boolean)
+                _useTextOptions = value
+                Owner.OnChanged()
+            End Set
+        End Property
+    End Class
+
+    Public Class TextOptions
+        Private ReadOnly Owner As AppearanceObject
+        Private _h As HorzAlignment
+        Private _v As VertAlignment
+
+        Friend Sub New(owner As AppearanceObject)
+            Me.Owner = owner
+        End Sub
+
+        Public Property HAlignment As HorzAlignment
+            Get
+                Return _h
+            End Get
+            Set(value As HorzAlignment)
+                _h = value
+                Owner.OnChanged()
+            End Set
+        End Property
+
+        Public Property VAlignment As VertAlignment
+            Get
+                Return _v
+            End Get
+            Set(value As VertAlignment)
+                _v = value
+                Owner.OnChanged()
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' Colours, font and text alignment of a control part. Setting a value also turns its Use* option on;
+    ''' Changed tells the owner to apply it.
+    ''' </summary>
+    Public Class AppearanceObject
+        Private _back, _fore As Color
+        Private _font As Font
+        Friend Event Changed As EventHandler
+
+        Public ReadOnly Property Options As AppearanceOptions
+        Public ReadOnly Property TextOptions As TextOptions
+
+        Public Sub New()
+            Options = New AppearanceOptions(Me)
+            TextOptions = New TextOptions(Me)
+        End Sub
+
+        Public Property BackColor As Color
+            Get
+                Return _back
+            End Get
+            Set(value As Color)
+                _back = value
+                Options.UseBackColor = True
+            End Set
+        End Property
+
+        Public Property ForeColor As Color
+            Get
+                Return _fore
+            End Get
+            Set(value As Color)
+                _fore = value
+                Options.UseForeColor = True
+            End Set
+        End Property
+
+        Public Property Font As Font
+            Get
+                Return _font
+            End Get
+            Set(value As Font)
+                _font = value
+                Options.UseFont = True
+            End Set
+        End Property
+
+        Friend Sub OnChanged()
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        Friend ReadOnly Property HasBackColor As Boolean
+            Get
+                Return Options.UseBackColor AndAlso Not _back.IsEmpty
+            End Get
+        End Property
+
+        Friend ReadOnly Property HasForeColor As Boolean
+            Get
+                Return Options.UseForeColor AndAlso Not _fore.IsEmpty
+            End Get
+        End Property
+
+        Friend ReadOnly Property HasFont As Boolean
+            Get
+                Return Options.UseFont AndAlso _font IsNot Nothing
+            End Get
+        End Property
+
+        ''' <summary>Puts the values in force on a control (a see-through colour only where the control takes one).</summary>
+        Friend Sub ApplyTo(c As Control)
+            Try
+                If HasBackColor Then c.BackColor = _back
+            Catch ex As ArgumentException
+            End Try
+            If HasForeColor Then c.ForeColor = _fore
+            If HasFont Then c.Font = _font
+        End Sub
+
+        Friend Sub ApplyTo(style As DataGridViewCellStyle)
+            If HasBackColor Then style.BackColor = _back : style.SelectionBackColor = ControlPaint.Dark(_back, 0.1F)
+            If HasForeColor Then style.ForeColor = _fore : style.SelectionForeColor = _fore
+            If HasFont Then style.Font = _font
+            If Options.UseTextOptions AndAlso TextOptions.HAlignment <> HorzAlignment.Default Then style.Alignment = Alignment()
+        End Sub
+
+        Friend Function Alignment() As DataGridViewContentAlignment
+            Dim v = If(TextOptions.VAlignment = VertAlignment.Top, 0, If(TextOptions.VAlignment = VertAlignment.Bottom, 2, 1))
+            Dim h = If(TextOptions.HAlignment = HorzAlignment.Center, 1, If(TextOptions.HAlignment = HorzAlignment.Far, 2, 0))
+            Return CType(1 << (v * 4 + h), DataGridViewContentAlignment)
+        End Function
+    End Class
+
+    Public Class SerializableAppearanceObject
+        Inherits AppearanceObject
+    End Class
+
+    ''' <summary>A list that tells its owner when it changes.</summary>
+    Public Class ItemCollection(Of T)
+        Inherits ObjectModel.Collection(Of T)
+        Friend Changed As Action
+
+        Public Sub AddRange(ParamArray items As T())
+            For Each i In items
+                Add(i)
+            Next
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
+            MyBase.InsertItem(index, item)
+            Changed?.Invoke()
+        End Sub
+
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            Changed?.Invoke()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            Changed?.Invoke()
+        End Sub
+    End Class
+
+    ''' <summary>Images of a button, caption, page or bar item.</summary>
+    Public Class ImageOptions
+        Private _image As Image
+        Private _align As XtraEditors.ImageAlignToText
+        Friend Event Changed As EventHandler
+        Public Property LargeImage As Image
+        Public Property SvgImage As Svg.SvgImage
+        Public Property SvgImageSize As Size
+
+        Public Property Image As Image
+            Get
+                Return _image
+            End Get
+            Set(value As Image)
+                _image = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Public Property ImageToTextAlignment As XtraEditors.ImageAlignToText
+            Get
+                Return _align
+            End Get
+            Set(value As XtraEditors.ImageAlignToText)
+                _align = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+    End Class
+End Namespace
+
+Namespace Utils.Svg
+    ''' <summary>An SVG image: the parsed document of the SVG text it was read from.</summary>
+    Public Class SvgImage
+        Private ReadOnly Document As XmlDocument
+
+        Private Sub New(doc As XmlDocument)
+            Document = doc
+        End Sub
+
+        ''' <summary>Reads SVG text; malformed XML or a root other than svg throws.</summary>
+        Public Shared Function FromStream(stream As IO.Stream) As SvgImage
+            Dim doc As New XmlDocument()
+            doc.Load(stream)
+            If doc.DocumentElement.LocalName <> "svg" Then Throw New FormatException("The stream does not hold an SVG image.")
+            Return New SvgImage(doc)
+        End Function
+    End Class
+End Namespace
+
+Namespace Data
+    Public Enum SummaryItemType
+        Sum
+        Count
+    End Enum
+
+    Public Enum ColumnSortOrder
+        None
+        Ascending
+        Descending
+    End Enum
+End Namespace
+
+Namespace Data.Mask
+    ''' <summary>Marks a numeric mask in MaskSettings ("MaskManagerType").</summary>
+    Public Class NumericMaskManager
+    End Class
+End Namespace
+
+Namespace LookAndFeel
+    ''' <summary>Fixed colours of the skin palette.</summary>
+    Public NotInheritable Class DXSkinColors
+        Public NotInheritable Class FillColors
+            Public Shared ReadOnly Property Primary As Color = Color.FromArgb(0, 120, 212)
+            Public Shared ReadOnly Property Danger As Color = Color.FromArgb(210, 54, 54)
+            Public Shared ReadOnly Property Success As Color = Color.FromArgb(40, 160, 70)
+            Public Shared ReadOnly Property Warning As Color = Color.FromArgb(240, 170, 30)
+        End Class
+
+        Public NotInheritable Class ForeColors
+            Public Shared ReadOnly Property Question As Color = Color.FromArgb(30, 110, 200)
+        End Class
+    End Class
+
+    Public Class UserLookAndFeel
+        Public Property SkinName As String = ""
+        Public Property UseDefaultLookAndFeel As Boolean = True
+    End Class
+End Namespace

@@ -1,0 +1,81 @@
+''' <summary>The start screen: the suppliers with open order lines (jobs 1–5).</summary>
+Public Class FrmSiparisTedListTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Kapat()
+    End Sub
+
+    Private Function Kodlar(Frm As FrmSiparisTedList) As List(Of String)
+        Return Enumerable.Range(0, Frm.GridView1.DataRowCount).Select(Function(i) Frm.GridView1.GetRowCellValue(i, "CARKOD").ToString).ToList
+    End Function
+
+    <Fact>
+    Public Sub ListsSuppliersWithOpenLinesAndTheirPendingLines()
+        Hazirla()
+        Dim Frm = Goster(New FrmSiparisTedList)
+        Assert.Equal({"T001", "T002"}, Kodlar(Frm))
+        Dim Kalemler = CType(Frm.GridView1.GetDetailView(0, 0), DevExpress.XtraGrid.Views.Grid.GridView)
+        Assert.Equal(2, Kalemler.DataRowCount)
+        Assert.Equal("TK-001", Kalemler.GetRowCellValue(0, "SIPHARTAKIPNO"))
+        Assert.Equal(1000D, CDec(Kalemler.GetRowCellValue(0, "SIPHARKALMIKTAR")))
+    End Sub
+
+    <Fact>
+    Public Sub SearchNarrowsWithWildcardAndButtonClears()
+        Hazirla()
+        Dim Frm = Goster(New FrmSiparisTedList)
+        Frm.txtAra.Text = "marmara*ltd"
+        Assert.Equal({"T002"}, Kodlar(Frm))
+        Frm.txtAra.Text = "çelik"
+        Assert.Equal({"T001"}, Kodlar(Frm))
+        Frm.txtAra.PerformClick(Frm.txtAra.Properties.Buttons(0))
+        Assert.Equal("", Frm.txtAra.Text)
+        Assert.Equal({"T001", "T002"}, Kodlar(Frm))
+    End Sub
+
+    <Fact>
+    Public Sub NetsisListsFromNetsisTables()
+        Hazirla()
+        Islemler.Uygulama = Obredex.Enums.Uygulama.Netsis
+        Dim Frm = Goster(New FrmSiparisTedList)
+        Assert.Equal({"N001"}, Kodlar(Frm))
+        Assert.Equal("Netsis Tedarikçi A.Ş.", Frm.GridView1.GetRowCellValue(0, "CARUNVAN"))
+    End Sub
+
+    <Fact>
+    Public Sub RefreshExportAndCloseWithLayoutKept()
+        Hazirla()
+        Dim Frm = Goster(New FrmSiparisTedList)
+        Assert.False(Frm.GridView1.OptionsBehavior.Editable)
+        Calistir("USE ETA_OBREDEX_2023" & vbLf & "UPDATE SIPHAR SET SIPHARKALMIKTAR=0 WHERE SIPHARCARKOD='T002'")
+        Tetikle(Frm, "KeyDown", New KeyEventArgs(Keys.F5))
+        Assert.Equal({"T001"}, Kodlar(Frm))
+
+        Frm.BarButtonItem2.PerformClick()
+        Dim Export = AcikForm(Of ObredexForms.FrmExport)()
+        Dim Dosya = IO.Path.Combine(IO.Path.GetTempPath, "tedarikci.csv")
+        Export.txtDosya.Text = Dosya
+        Export.btnAktar.PerformClick()
+        Dim Satirlar = IO.File.ReadAllLines(Dosya)
+        Assert.Equal(2, Satirlar.Length)
+        Assert.StartsWith("""Tedarikçi Kodu"",""Tedarikçi Unvanı""", Satirlar(0))
+        Assert.StartsWith("""T001"",""Anadolu Çelik A.Ş.""", Satirlar(1))
+
+        Frm.GridColumn2.Width = 333
+        Tetikle(Frm, "KeyDown", New KeyEventArgs(Keys.Escape))
+        Assert.True(Frm.IsDisposed)
+        Assert.Equal(333, Goster(New FrmSiparisTedList).GridColumn2.Width)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickOpensReceiptForTheSupplier()
+        Hazirla()
+        Dim Frm = Goster(New FrmSiparisTedList)
+        Frm.GridView1.FocusedRowHandle = 1
+        Tetikle(Frm.GridControl1, "DoubleClick", EventArgs.Empty)
+        Dim Kabul = AcikForm(Of FrmMalKabul)()
+        Assert.Equal("T002", Kabul.txtCarKod.Text)
+        Assert.Equal(1, Kabul.GridViewBekleyenSiparis.DataRowCount)
+    End Sub
+End Class
