@@ -200,7 +200,7 @@ Namespace XtraEditors.Repository
 
     Public Class RepositoryItemTextEdit
         Inherits RepositoryItem
-        Private _maxLength As Integer
+        Public Property MaxLength As Integer
         Public ReadOnly Property MaskSettings As New MaskSettings
         Public Property NullText As String = ""
         Public Property NullValuePrompt As String = ""
@@ -209,16 +209,6 @@ Namespace XtraEditors.Repository
         Public Sub New()
             MaskSettings.Changed = AddressOf OnChanged
         End Sub
-
-        Public Property MaxLength As Integer
-            Get
-                Return _maxLength
-            End Get
-            Set(value As Integer)
-                _maxLength = value
-                OnChanged()
-            End Set
-        End Property
     End Class
 
     Public Class RepositoryItemMemoEdit
@@ -228,23 +218,13 @@ Namespace XtraEditors.Repository
 
     Public Class RepositoryItemButtonEdit
         Inherits RepositoryItemTextEdit
-        Private _style As TextEditStyles
+        Public Property TextEditStyle As TextEditStyles
         Public ReadOnly Property Buttons As New ItemCollection(Of EditorButton)
         Public Event ButtonClick As ButtonPressedEventHandler
 
         Public Sub New()
             Buttons.Changed = AddressOf OnChanged
         End Sub
-
-        Public Property TextEditStyle As TextEditStyles
-            Get
-                Return _style
-            End Get
-            Set(value As TextEditStyles)
-                _style = value
-                OnChanged()
-            End Set
-        End Property
 
         ''' <summary>Raises ButtonClick, as a click on one of the buttons does (also for a button cell of a grid).</summary>
         Protected Friend Sub RaiseButtonClick(sender As Object, e As ButtonPressedEventArgs)
@@ -310,37 +290,17 @@ Namespace XtraEditors.Repository
 
     Public Class RepositoryItemCheckEdit
         Inherits RepositoryItem
-        Private _caption As String = ""
-
-        Public Property Caption As String
-            Get
-                Return _caption
-            End Get
-            Set(value As String)
-                _caption = value
-                OnChanged()
-            End Set
-        End Property
+        Public Property Caption As String = ""
     End Class
 
     Public Class RepositoryItemRadioGroup
         Inherits RepositoryItem
-        Private _columns As Integer
+        Public Property Columns As Integer
         Public ReadOnly Property Items As New ItemCollection(Of RadioGroupItem)
 
         Public Sub New()
             Items.Changed = AddressOf OnChanged
         End Sub
-
-        Public Property Columns As Integer
-            Get
-                Return _columns
-            End Get
-            Set(value As Integer)
-                _columns = value
-                OnChanged()
-            End Set
-        End Property
     End Class
 End Namespace
 
@@ -458,10 +418,12 @@ Namespace XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
 
         Public Sub New()
-            AddHandler Appearance.Changed, Sub()
-                                               Appearance.ApplyTo(Me)
-                                               If Appearance.Options.UseTextOptions Then TextAlign = CType(Appearance.Alignment(), ContentAlignment)
-                                           End Sub
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If Appearance.Options.UseTextOptions Then TextAlign = CType(Appearance.Alignment(), ContentAlignment)
         End Sub
     End Class
 

@@ -245,26 +245,11 @@ Namespace XtraGrid.Views.Base
 End Namespace
 
 Namespace XtraGrid.Views.Grid
-    ''' <summary>Options whose change shows the view again.</summary>
-    Public MustInherit Class ViewOptions
-        Private ReadOnly OnChange As Action
-
-        Friend Sub New(onChange As Action)
-            Me.OnChange = onChange
-        End Sub
-
-        Protected Sub SetValue(Of T)(ByRef field As T, value As T)
-            field = value
-            OnChange()
-        End Sub
-    End Class
-
     Public Class GridOptionsView
-        Inherits ViewOptions
-        Private _showFooter As Boolean
-        Private _showIndicator As Boolean = True
-        Private _columnAutoWidth As Boolean = True
-        Private _rowAutoHeight As Boolean
+        Public Property ShowFooter As Boolean
+        Public Property ShowIndicator As Boolean = True
+        Public Property ColumnAutoWidth As Boolean = True
+        Public Property RowAutoHeight As Boolean
         Public Property ColumnHeaderAutoHeight As DefaultBoolean = DefaultBoolean.Default
         Public Property EnableAppearanceEvenRow As Boolean
         Public Property EnableAppearanceOddRow As Boolean
@@ -272,55 +257,16 @@ Namespace XtraGrid.Views.Grid
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowHorizontalLines As DefaultBoolean = DefaultBoolean.Default
         Public Property ShowVerticalLines As DefaultBoolean = DefaultBoolean.Default
-
-        Friend Sub New(onChange As Action)
-            MyBase.New(onChange)
-        End Sub
-
-        Public Property ShowFooter As Boolean
-            Get
-                Return _showFooter
-            End Get
-            Set(value As Boolean)
-                SetValue(_showFooter, value)
-            End Set
-        End Property
-
-        Public Property ShowIndicator As Boolean
-            Get
-                Return _showIndicator
-            End Get
-            Set(value As Boolean)
-                SetValue(_showIndicator, value)
-            End Set
-        End Property
-
-        Public Property ColumnAutoWidth As Boolean
-            Get
-                Return _columnAutoWidth
-            End Get
-            Set(value As Boolean)
-                SetValue(_columnAutoWidth, value)
-            End Set
-        End Property
-
-        Public Property RowAutoHeight As Boolean
-            Get
-                Return _rowAutoHeight
-            End Get
-            Set(value As Boolean)
-                SetValue(_rowAutoHeight, value)
-            End Set
-        End Property
     End Class
 
+    ''' <summary>The find panel; a change shows the view again.</summary>
     Public Class GridOptionsFind
-        Inherits ViewOptions
+        Private ReadOnly OnChange As Action
         Private _alwaysVisible As Boolean
         Private _findNullPrompt As String = ""
 
         Friend Sub New(onChange As Action)
-            MyBase.New(onChange)
+            Me.OnChange = onChange
         End Sub
 
         Public Property AlwaysVisible As Boolean
@@ -328,7 +274,8 @@ Namespace XtraGrid.Views.Grid
                 Return _alwaysVisible
             End Get
             Set(value As Boolean)
-                SetValue(_alwaysVisible, value)
+                _alwaysVisible = value
+                OnChange()
             End Set
         End Property
 
@@ -337,7 +284,8 @@ Namespace XtraGrid.Views.Grid
                 Return _findNullPrompt
             End Get
             Set(value As String)
-                SetValue(_findNullPrompt, value)
+                _findNullPrompt = value
+                OnChange()
             End Set
         End Property
     End Class
@@ -391,7 +339,6 @@ Namespace XtraGrid.Views.Grid
     ''' </summary>
     Public Class GridView
         Inherits BaseView
-        Private _rowHeight, _columnPanelRowHeight As Integer
         Private _focused As Integer
         Private _baseFilter As String = ""
         Private _find As String = ""
@@ -399,9 +346,11 @@ Namespace XtraGrid.Views.Grid
         Private _selectPending As Boolean
         Friend Rows As DataView
         Friend Grid As DataGridView
+        Public Property RowHeight As Integer
+        Public Property ColumnPanelRowHeight As Integer
         Public ReadOnly Property Columns As New GridColumnCollection(Me)
         Public ReadOnly Property Appearance As New GridViewAppearances(AddressOf Changed)
-        Public ReadOnly Property OptionsView As New GridOptionsView(AddressOf Changed)
+        Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsFind As New GridOptionsFind(AddressOf Changed)
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
@@ -409,26 +358,6 @@ Namespace XtraGrid.Views.Grid
         Public Property PreviewIndent As Integer
         Public Event RowStyle(sender As Object, e As RowStyleEventArgs)
         Public Event RowCellStyle(sender As Object, e As RowCellStyleEventArgs)
-
-        Public Property RowHeight As Integer
-            Get
-                Return _rowHeight
-            End Get
-            Set(value As Integer)
-                _rowHeight = value
-                Changed()
-            End Set
-        End Property
-
-        Public Property ColumnPanelRowHeight As Integer
-            Get
-                Return _columnPanelRowHeight
-            End Get
-            Set(value As Integer)
-                _columnPanelRowHeight = value
-                Changed()
-            End Set
-        End Property
 
         ''' <summary>Visible columns in VisibleIndex order.</summary>
         Public ReadOnly Property VisibleColumns As List(Of GridColumn)
@@ -645,8 +574,8 @@ Namespace XtraGrid.Views.Grid
                 g.AutoSizeColumnsMode = If(OptionsView.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
                 g.AutoSizeRowsMode = If(OptionsView.RowAutoHeight, DataGridViewAutoSizeRowsMode.AllCells, DataGridViewAutoSizeRowsMode.None)
                 g.RowHeadersVisible = OptionsView.ShowIndicator
-                g.RowTemplate.Height = If(_rowHeight > 0, _rowHeight, 22)
-                If _columnPanelRowHeight > 0 Then g.ColumnHeadersHeight = _columnPanelRowHeight
+                g.RowTemplate.Height = If(RowHeight > 0, RowHeight, 22)
+                If ColumnPanelRowHeight > 0 Then g.ColumnHeadersHeight = ColumnPanelRowHeight
                 g.DefaultCellStyle = New DataGridViewCellStyle(g.DefaultCellStyle) With {.SelectionBackColor = Color.FromArgb(200, 225, 250), .SelectionForeColor = Color.Black}
                 Appearance.Row.ApplyTo(g.DefaultCellStyle)
                 If Appearance.FocusedRow.HasBackColor Then g.DefaultCellStyle.SelectionBackColor = Appearance.FocusedRow.BackColor
@@ -692,7 +621,7 @@ Namespace XtraGrid.Views.Grid
             For Each dc As DataGridViewColumn In Grid.Columns
                 Dim c = TryCast(dc.Tag, GridColumn)
                 If c Is Nothing Then Continue For
-                c.WidthValue = dc.Width
+                c.Width = dc.Width
                 c.VisibleIndexValue = dc.DisplayIndex
             Next
         End Sub
@@ -746,14 +675,14 @@ Namespace XtraGrid.Columns
     ''' <summary>A column of a grid view: the field it shows, its caption, place, width, format and in-cell editor.</summary>
     Public Class GridColumn
         Friend View As GridView
-        Private _fieldName As String = ""
-        Private _caption As String = ""
-        Private _visible As Boolean
-        Private _minWidth As Integer
-        Private _columnEdit As RepositoryItem
-        Friend WidthValue As Integer = 75
         Friend VisibleIndexValue As Integer = -1
+        Private _visible As Boolean
         Public Property Name As String = ""
+        Public Property FieldName As String = ""
+        Public Property Caption As String = ""
+        Public Property Width As Integer = 75
+        Public Property MinWidth As Integer
+        Public Property ColumnEdit As RepositoryItem
         Public ReadOnly Property DisplayFormat As New FormatInfo
         Public ReadOnly Property GroupFormat As New FormatInfo
         Public ReadOnly Property OptionsColumn As New OptionsColumn
@@ -763,26 +692,6 @@ Namespace XtraGrid.Columns
         Public Sub New()
             AddHandler AppearanceHeader.Changed, Sub() View?.Changed()
         End Sub
-
-        Public Property FieldName As String
-            Get
-                Return _fieldName
-            End Get
-            Set(value As String)
-                _fieldName = value
-                View?.Changed()
-            End Set
-        End Property
-
-        Public Property Caption As String
-            Get
-                Return _caption
-            End Get
-            Set(value As String)
-                _caption = value
-                View?.Changed()
-            End Set
-        End Property
 
         Public Property Visible As Boolean
             Get
@@ -806,36 +715,6 @@ Namespace XtraGrid.Columns
             Set(value As Integer)
                 VisibleIndexValue = value
                 _visible = value >= 0
-                View?.Changed()
-            End Set
-        End Property
-
-        Public Property Width As Integer
-            Get
-                Return WidthValue
-            End Get
-            Set(value As Integer)
-                WidthValue = value
-                View?.Changed()
-            End Set
-        End Property
-
-        Public Property MinWidth As Integer
-            Get
-                Return _minWidth
-            End Get
-            Set(value As Integer)
-                _minWidth = value
-                View?.Changed()
-            End Set
-        End Property
-
-        Public Property ColumnEdit As RepositoryItem
-            Get
-                Return _columnEdit
-            End Get
-            Set(value As RepositoryItem)
-                _columnEdit = value
                 View?.Changed()
             End Set
         End Property

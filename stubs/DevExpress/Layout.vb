@@ -124,6 +124,7 @@ Namespace XtraLayout
         Private Const HeaderHeight As Integer = 24
         Private ReadOnly Captions As New List(Of (Bounds As Rectangle, Text As String, Font As Font, Color As Color, Frame As Boolean))
         Private ReadOnly Headers As New List(Of (Bounds As Rectangle, Tabs As TabbedControlGroup, Page As LayoutControlGroup))
+        Private ReadOnly Hidden As New HashSet(Of Control)
         Private _arranging As Boolean
         Public Property Root As New LayoutControlGroup
         Public ReadOnly Property Appearance As New LayoutControlAppearance
@@ -194,8 +195,12 @@ Namespace XtraLayout
 
         Private Sub PlaceItem(item As LayoutControlItem, bounds As Rectangle, visible As Boolean, caption As AppearanceObject)
             If item.Control Is Nothing Then Return
-            item.Control.Visible = visible
-            If Not visible Then Return
+            If Not visible Then
+                If item.Control.Visible Then Hidden.Add(item.Control)
+                item.Control.Visible = False
+                Return
+            End If
+            If Hidden.Remove(item.Control) Then item.Control.Visible = True
             Dim p = item.Padding
             Dim r As New Rectangle(bounds.X + p.Left, bounds.Y + p.Top, bounds.Width - p.Left - p.Right, bounds.Height - p.Top - p.Bottom)
             If item.TextVisible AndAlso item.Text <> "" Then

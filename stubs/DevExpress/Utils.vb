@@ -74,102 +74,30 @@ Namespace Utils
         End Function
     End Class
 
-    ''' <summary>Which appearance values are in force.</summary>
+    ''' <summary>Which appearance values are in force (setting a value turns its option on).</summary>
     Public Class AppearanceOptions
-        Private ReadOnly Owner As AppearanceObject
-        Private _useBackColor, _useForeColor, _useFont, _useTextOptions As Boolean
-
-        Friend Sub New(owner As AppearanceObject)
-            Me.Owner = owner
-        End Sub
-
         Public Property UseBackColor As Boolean
-            Get
-                Return _useBackColor
-            End Get
-            Set(value As Boolean)
-                _useBackColor = value
-                Owner.OnChanged()
-            End Set
-        End Property
-
         Public Property UseForeColor As Boolean
-            Get
-                Return _useForeColor
-            End Get
-            Set(value As Boolean)
-                _useForeColor = value
-                Owner.OnChanged()
-            End Set
-        End Property
-
         Public Property UseFont As Boolean
-            Get
-                Return _useFont
-            End Get
-            Set(value As Boolean)
-                _useFont = value
-                Owner.OnChanged()
-            End Set
-        End Property
-
         Public Property UseTextOptions As Boolean
-            Get
-                Return _useTextOptions
-            End Get
-            Set(value As Boolean)
-                _useTextOptions = value
-                Owner.OnChanged()
-            End Set
-        End Property
     End Class
 
     Public Class TextOptions
-        Private ReadOnly Owner As AppearanceObject
-        Private _h As HorzAlignment
-        Private _v As VertAlignment
-
-        Friend Sub New(owner As AppearanceObject)
-            Me.Owner = owner
-        End Sub
-
         Public Property HAlignment As HorzAlignment
-            Get
-                Return _h
-            End Get
-            Set(value As HorzAlignment)
-                _h = value
-                Owner.OnChanged()
-            End Set
-        End Property
-
         Public Property VAlignment As VertAlignment
-            Get
-                Return _v
-            End Get
-            Set(value As VertAlignment)
-                _v = value
-                Owner.OnChanged()
-            End Set
-        End Property
     End Class
 
     ''' <summary>
-    ''' Colours, font and text alignment of a control part. Setting a value also turns its Use* option on;
-    ''' Changed tells the owner to apply it.
+    ''' Colours, font and text alignment of a control part. Setting a value also turns its Use* option on
+    ''' and raises Changed, on which the owner applies it.
     ''' </summary>
     Public Class AppearanceObject
         Private _back, _fore As Color
         Private _font As Font
         Friend Event Changed As EventHandler
 
-        Public ReadOnly Property Options As AppearanceOptions
-        Public ReadOnly Property TextOptions As TextOptions
-
-        Public Sub New()
-            Options = New AppearanceOptions(Me)
-            TextOptions = New TextOptions(Me)
-        End Sub
+        Public ReadOnly Property Options As New AppearanceOptions
+        Public ReadOnly Property TextOptions As New TextOptions
 
         Public Property BackColor As Color
             Get
@@ -178,6 +106,7 @@ Namespace Utils
             Set(value As Color)
                 _back = value
                 Options.UseBackColor = True
+                OnChanged()
             End Set
         End Property
 
@@ -188,6 +117,7 @@ Namespace Utils
             Set(value As Color)
                 _fore = value
                 Options.UseForeColor = True
+                OnChanged()
             End Set
         End Property
 
@@ -198,6 +128,7 @@ Namespace Utils
             Set(value As Font)
                 _font = value
                 Options.UseFont = True
+                OnChanged()
             End Set
         End Property
 
