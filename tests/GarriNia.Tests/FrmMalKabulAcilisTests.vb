@@ -11,8 +11,9 @@ Public Class FrmMalKabulAcilisTests
         Hazirla()
         Dim Frm = Goster(New FrmMalKabul("T001"))
         Assert.Equal(2, Frm.GridViewBekleyenSiparis.DataRowCount)
-        Assert.Equal(1000D, CDec(Frm.GridViewBekleyenSiparis.GetRowCellValue(0, "SIPHARKALMIKTAR")))
-        Assert.Equal("D-BOYA", Frm.GridViewBekleyenSiparis.GetRowCellValue(1, "SONRAKIDEPO"))
+        Dim Satirlar = Enumerable.Range(0, 2).Select(AddressOf Frm.GridViewBekleyenSiparis.GetDataRow).OrderBy(Function(r) r("SIPHARTAKIPNO")).ToList
+        Assert.Equal(1000D, CDec(Satirlar(0)("SIPHARKALMIKTAR")))
+        Assert.Equal("D-BOYA", Satirlar(1)("SONRAKIDEPO"))
         Assert.Equal(1, CInt(Frm.txtIrsfisTip.EditValue))
         Assert.Equal(2, CType(Frm.txtAdresTip.Properties.DataSource, DataTable).Rows.Count)
         Assert.Equal("Anadolu Çelik A.Ş.", Frm.txtCarUnvan.Text)

@@ -16,9 +16,7 @@ Public Class FrmSiparisTedListTests
         Dim Frm = Goster(New FrmSiparisTedList)
         Assert.Equal({"T001", "T002"}, Kodlar(Frm))
         Dim Kalemler = CType(Frm.GridView1.GetDetailView(0, 0), DevExpress.XtraGrid.Views.Grid.GridView)
-        Assert.Equal(2, Kalemler.DataRowCount)
-        Assert.Equal("TK-001", Kalemler.GetRowCellValue(0, "SIPHARTAKIPNO"))
-        Assert.Equal(1000D, CDec(Kalemler.GetRowCellValue(0, "SIPHARKALMIKTAR")))
+        Assert.Equal({"TK-001/1000", "TK-002/200"}, Enumerable.Range(0, Kalemler.DataRowCount).Select(Function(i) Kalemler.GetRowCellValue(i, "SIPHARTAKIPNO").ToString & "/" & CDec(Kalemler.GetRowCellValue(i, "SIPHARKALMIKTAR")).ToString("0")).OrderBy(Function(s) s))
     End Sub
 
     <Fact>
