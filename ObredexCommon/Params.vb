@@ -11,26 +11,26 @@ Namespace Obredex.Params
     ''' <summary>
     ''' The program's parameters by group. Each Shared field of a group is read from the company's
     ''' TPARAMETRE row whose PARGRUP is the group's name and PARAD the field's name; a field with no
-    ''' row keeps its default.
+    ''' row is empty or zero.
     ''' </summary>
     Public NotInheritable Class ParamList
         Public NotInheritable Class Irsaliye
-            Public Shared KFisOzelKodOnDegerOzelKod1 As String = ""
-            Public Shared KFisOzelKodOnDegerOzelKod2 As String = ""
-            Public Shared KFisOzelKodOnDegerOzelKod3 As String = ""
+            Public Shared KFisOzelKodOnDegerOzelKod1 As String
+            Public Shared KFisOzelKodOnDegerOzelKod2 As String
+            Public Shared KFisOzelKodOnDegerOzelKod3 As String
             Public Shared GFisOzelKodZorunlu1 As Integer
             Public Shared GFisOzelKodZorunlu2 As Integer
             Public Shared GFisOzelKodZorunlu3 As Integer
         End Class
 
         Public NotInheritable Class Depo
-            Public Shared KAnaDepoKodu As String = ""
-            Public Shared KKabulDepoKodu As String = ""
-            Public Shared KRedDepoKodu As String = ""
-            Public Shared KSartliKabulDepoKodu As String = ""
-            Public Shared KKaliteKabulDepoKodu As String = ""
-            Public Shared KKaliteRedDepoKodu As String = ""
-            Public Shared KKaliteSartliKabulDepoKodu As String = ""
+            Public Shared KAnaDepoKodu As String
+            Public Shared KKabulDepoKodu As String
+            Public Shared KRedDepoKodu As String
+            Public Shared KSartliKabulDepoKodu As String
+            Public Shared KKaliteKabulDepoKodu As String
+            Public Shared KKaliteRedDepoKodu As String
+            Public Shared KKaliteSartliKabulDepoKodu As String
             Public Shared GDepoPartiKoduTakipNoOlsun As Integer
             Public Shared GOtomatikBirimDonusum As Integer
         End Class
@@ -47,11 +47,13 @@ Namespace Obredex.Params
             End Using
             For Each grup In GetType(ParamList).GetNestedTypes()
                 For Each alan In grup.GetFields(BindingFlags.Public Or BindingFlags.Static)
+                    Dim deger As Object = If(alan.FieldType Is GetType(String), "", Activator.CreateInstance(alan.FieldType))
                     For Each dr As DataRow In dt.Rows
                         If dr("PARGRUP").ToString.Trim = grup.Name AndAlso dr("PARAD").ToString.Trim = alan.Name Then
-                            alan.SetValue(Nothing, System.Convert.ChangeType(dr("PARDEGER").ToString.Trim, alan.FieldType))
+                            deger = System.Convert.ChangeType(dr("PARDEGER").ToString.Trim, alan.FieldType)
                         End If
                     Next
+                    alan.SetValue(Nothing, deger)
                 Next
             Next
         End Sub
