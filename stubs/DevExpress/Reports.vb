@@ -79,7 +79,7 @@ Namespace XtraReports.UI
         ''' <summary>
         ''' A modal window "XtraReportDesignerForm" listing the data source's columns with check boxes
         ''' (CheckedListBox "lstFields"); its Save button ("btnSave") writes the layout to the file the report
-        ''' was loaded from, or to DisplayName under LayoutFolder.
+        ''' was loaded from, or to DisplayName under LayoutFolder (created when missing).
         ''' </summary>
         Public Sub ShowDesigner()
             Dim view = Table()
@@ -95,6 +95,7 @@ Namespace XtraReports.UI
                                            Fields.Clear()
                                            Fields.AddRange(list.CheckedItems.Cast(Of String)())
                                            Dim path = If(_layoutPath, IO.Path.Combine(LayoutFolder, DisplayName))
+                                           IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(path)))
                                            SaveLayout(path)
                                            _layoutPath = path
                                        End Sub
