@@ -1,10 +1,6 @@
 ''' <summary>The receipt screen opens and loads (jobs 6, 7, 20).</summary>
 Public Class FrmMalKabulAcilisTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Kapat()
-    End Sub
+    Inherits FormTesti
 
     <Fact>
     Public Sub LoadsTheSuppliersOrderLinesCardAddressAndDefaults()

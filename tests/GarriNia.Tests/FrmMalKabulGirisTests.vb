@@ -2,27 +2,12 @@ Imports DevExpress.LookAndFeel
 
 ''' <summary>Entering receipt lines on the receipt screen (jobs 8–14, 18, 19).</summary>
 Public Class FrmMalKabulGirisTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Kapat()
-    End Sub
+    Inherits FormTesti
 
     Private Function Ac(CarKod As String, Optional Ek As String = "") As FrmMalKabul
         Hazirla(Ek)
         Return Goster(New FrmMalKabul(CarKod))
     End Function
-
-    Private Function Satir(Frm As FrmMalKabul, TakipNo As String) As Integer
-        Dim View = Frm.GridViewBekleyenSiparis
-        Return Enumerable.Range(0, View.DataRowCount).First(Function(i) View.GetRowCellValue(i, "SIPHARTAKIPNO").ToString = TakipNo)
-    End Function
-
-    ''' <summary>Double-clicks the pending line with that tracking number.</summary>
-    Private Sub Sec(Frm As FrmMalKabul, TakipNo As String)
-        Frm.GridViewBekleyenSiparis.FocusedRowHandle = Satir(Frm, TakipNo)
-        Tetikle(Frm.GridControl1, "DoubleClick", EventArgs.Empty)
-    End Sub
 
     Private Function Ekle(Frm As FrmMalKabul) As List(Of String)
         Return Cevapla(AddressOf Frm.SimpleButton7.PerformClick)

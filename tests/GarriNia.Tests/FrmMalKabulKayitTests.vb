@@ -1,10 +1,6 @@
 ''' <summary>Saving a goods receipt (job 15).</summary>
 Public Class FrmMalKabulKayitTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Kapat()
-    End Sub
+    Inherits FormTesti
 
     ''' <summary>Opens the receipt screen as the start screen does.</summary>
     Private Function Ac(CarKod As String, Optional Ek As String = "") As FrmMalKabul
@@ -16,9 +12,7 @@ Public Class FrmMalKabulKayitTests
 
     ''' <summary>Picks the pending line and adds it to the received list with status Kabul.</summary>
     Private Sub Ekle(Frm As FrmMalKabul, TakipNo As String, Miktar As Decimal, Optional Parti As String = "", Optional Sertifika As String = "")
-        Dim View = Frm.GridViewBekleyenSiparis
-        View.FocusedRowHandle = Enumerable.Range(0, View.DataRowCount).First(Function(i) View.GetRowCellValue(i, "SIPHARTAKIPNO").ToString = TakipNo)
-        Tetikle(Frm.GridControl1, "DoubleClick", EventArgs.Empty)
+        Sec(Frm, TakipNo)
         Frm.txtmiktar.EditValue = Miktar
         Frm.SimpleButton4.PerformClick()
         Frm.txtpartino.Text = Parti

@@ -1,10 +1,6 @@
 ''' <summary>The start screen: the suppliers with open order lines (jobs 1–5).</summary>
 Public Class FrmSiparisTedListTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Kapat()
-    End Sub
+    Inherits FormTesti
 
     Private Function Kodlar(Frm As FrmSiparisTedList) As List(Of String)
         Return Enumerable.Range(0, Frm.GridView1.DataRowCount).Select(Function(i) Frm.GridView1.GetRowCellValue(i, "CARKOD").ToString).ToList

@@ -88,9 +88,26 @@ Public Module Ortam
         Return Application.OpenForms.OfType(Of T).LastOrDefault
     End Function
 
-    Sub Kapat()
+    ''' <summary>The row of the receipt screen's pending line with that tracking number.</summary>
+    Function Satir(Frm As FrmMalKabul, TakipNo As String) As Integer
+        Dim View = Frm.GridViewBekleyenSiparis
+        Return Enumerable.Range(0, View.DataRowCount).First(Function(i) View.GetRowCellValue(i, "SIPHARTAKIPNO").ToString = TakipNo)
+    End Function
+
+    ''' <summary>Double-clicks the pending line with that tracking number.</summary>
+    Sub Sec(Frm As FrmMalKabul, TakipNo As String)
+        Frm.GridViewBekleyenSiparis.FocusedRowHandle = Satir(Frm, TakipNo)
+        Tetikle(Frm.GridControl1, "DoubleClick", EventArgs.Empty)
+    End Sub
+End Module
+
+''' <summary>A test class whose forms are closed after each test.</summary>
+Public MustInherit Class FormTesti
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
         For Each Frm In Application.OpenForms.Cast(Of Form).ToList
             Frm.Dispose()
         Next
     End Sub
-End Module
+End Class

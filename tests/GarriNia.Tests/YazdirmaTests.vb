@@ -1,10 +1,6 @@
 ''' <summary>Printing the waybill, labels and the label design (jobs 16, 17, 21, 22).</summary>
 Public Class YazdirmaTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Kapat()
-    End Sub
+    Inherits FormTesti
 
     ''' <summary>The receipt screen of T001 with 2.3 kg of paint and 4 plates received.</summary>
     Private Function Kabul() As FrmMalKabul
@@ -12,10 +8,9 @@ Public Class YazdirmaTests
         Dim Frm As New FrmMalKabul("T001")
         Frm.Yeni(True)
         Goster(Frm)
-        For Each Satir In {("TK-002", 2.3D), ("TK-001", 100D)}
-            Frm.GridViewBekleyenSiparis.FocusedRowHandle = Enumerable.Range(0, 2).First(Function(i) Frm.GridViewBekleyenSiparis.GetRowCellValue(i, "SIPHARTAKIPNO").ToString = Satir.Item1)
-            Tetikle(Frm.GridControl1, "DoubleClick", EventArgs.Empty)
-            Frm.txtmiktar.EditValue = Satir.Item2
+        For Each Kalem In {("TK-002", 2.3D), ("TK-001", 100D)}
+            Sec(Frm, Kalem.Item1)
+            Frm.txtmiktar.EditValue = Kalem.Item2
             Frm.SimpleButton4.PerformClick()
             Frm.SimpleButton7.PerformClick()
         Next
