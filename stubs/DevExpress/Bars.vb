@@ -4,24 +4,15 @@ Imports DevExpress.Utils
 
 Namespace XtraBars
     Public Enum BarDockStyle
-        None
-        Left
         Top
-        Right
-        Bottom
         Standalone
     End Enum
 
     Public Enum BarLinkUserDefines
-        None
-        Caption
         PaintStyle
     End Enum
 
     Public Enum BarItemPaintStyle
-        Standard
-        Caption
-        CaptionInMenu
         CaptionGlyph
     End Enum
 
@@ -35,33 +26,18 @@ Namespace XtraBars
 
     Public Class ItemClickEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Item As BarItem
-
-        Public Sub New(item As BarItem)
-            Me.Item = item
-        End Sub
     End Class
 
     ''' <summary>A command: shown as a button on the bars that link it; PerformClick, a click or its shortcut raise ItemClick.</summary>
     Public Class BarItem
         Friend ReadOnly Links As New List(Of ToolStripItem)
-        Private _caption As String = ""
         Private _enabled As Boolean = True
         Public Property Id As Integer
         Public Property Name As String = ""
+        Public Property Caption As String = ""
         Public Property ItemShortcut As BarShortcut
         Public ReadOnly Property ImageOptions As New ImageOptions
         Public Event ItemClick(sender As Object, e As ItemClickEventArgs)
-
-        Public Property Caption As String
-            Get
-                Return _caption
-            End Get
-            Set(value As String)
-                _caption = value
-                Links.ForEach(Sub(l) l.Text = value)
-            End Set
-        End Property
 
         Public Property Enabled As Boolean
             Get
@@ -74,7 +50,7 @@ Namespace XtraBars
         End Property
 
         Public Sub PerformClick()
-            If _enabled Then RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me))
+            If _enabled Then RaiseEvent ItemClick(Me, New ItemClickEventArgs())
         End Sub
     End Class
 
@@ -84,20 +60,16 @@ Namespace XtraBars
 
     Public Class LinkPersistInfo
         Public ReadOnly Property Item As BarItem
-        Public ReadOnly Property PaintStyle As BarItemPaintStyle
         Public ReadOnly Property BeginGroup As Boolean
-        Public ReadOnly Property Visible As Boolean = True
 
         Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, paintStyle As BarItemPaintStyle)
             Me.Item = item
-            Me.PaintStyle = paintStyle
         End Sub
 
         Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, caption As String, beginGroup As Boolean, visible As Boolean, mostRecentlyUsed As Boolean,
                        width As Integer, glyph As Object, paintStyle As BarItemPaintStyle)
             Me.New(userDefine, item, paintStyle)
             Me.BeginGroup = beginGroup
-            Me.Visible = visible
         End Sub
     End Class
 
@@ -144,9 +116,6 @@ Namespace XtraBars
         Public Property MainMenu As Bar
         Public Property MaxItemId As Integer
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(container As IContainer)
             container.Add(Me)
         End Sub
@@ -156,16 +125,14 @@ Namespace XtraBars
                 Return _form
             End Get
             Set(value As Control)
-                If _form IsNot Nothing Then RemoveHandler _form.KeyDown, AddressOf FormKeyDown
                 _form = value
-                If value Is Nothing Then Return
                 AddHandler value.KeyDown, AddressOf FormKeyDown
-                If TypeOf value Is Form Then DirectCast(value, Form).KeyPreview = True
+                DirectCast(value, Form).KeyPreview = True
             End Set
         End Property
 
         Private Sub FormKeyDown(sender As Object, e As KeyEventArgs)
-            Dim item = Items.FirstOrDefault(Function(i) i.ItemShortcut IsNot Nothing AndAlso i.ItemShortcut.Key <> Keys.None AndAlso i.ItemShortcut.Key = e.KeyData AndAlso i.Enabled)
+            Dim item = Items.FirstOrDefault(Function(i) i.ItemShortcut IsNot Nothing AndAlso i.ItemShortcut.Key = e.KeyData AndAlso i.Enabled)
             If item Is Nothing Then Return
             e.Handled = True
             item.PerformClick()
@@ -177,20 +144,18 @@ Namespace XtraBars
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             For Each bar In Bars
                 Dim dock = If(bar.DockStyle = BarDockStyle.Standalone, bar.StandaloneBarDockControl,
-                              DockControls.FirstOrDefault(Function(d) Not TypeOf d Is StandaloneBarDockControl AndAlso d.Dock.ToString() = bar.DockStyle.ToString()))
-                If dock Is Nothing Then Continue For
+                              DockControls.First(Function(d) Not TypeOf d Is StandaloneBarDockControl AndAlso d.Dock = DockStyle.Top))
                 Dim strip As New ToolStrip With {.Name = bar.BarName, .Text = bar.Text, .Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden}
-                For Each link In bar.LinksPersistInfo.Where(Function(l) l.Visible AndAlso l.Item IsNot Nothing)
-                    If link.BeginGroup AndAlso strip.Items.Count > 0 Then strip.Items.Add(New ToolStripSeparator())
+                For Each link In bar.LinksPersistInfo
+                    If link.BeginGroup Then strip.Items.Add(New ToolStripSeparator())
                     Dim item = link.Item
-                    Dim button As New ToolStripButton(item.Caption, item.ImageOptions.Image) With {.Name = item.Name, .Enabled = item.Enabled,
-                        .DisplayStyle = If(link.PaintStyle = BarItemPaintStyle.CaptionGlyph OrElse item.ImageOptions.Image Is Nothing, ToolStripItemDisplayStyle.ImageAndText, ToolStripItemDisplayStyle.Image)}
+                    Dim button As New ToolStripButton(item.Caption, item.ImageOptions.Image) With {.Name = item.Name, .Enabled = item.Enabled}
                     AddHandler button.Click, Sub() item.PerformClick()
                     item.Links.Add(button)
                     strip.Items.Add(button)
                 Next
                 dock.Controls.Add(strip)
-                If dock.Dock <> DockStyle.Left AndAlso dock.Dock <> DockStyle.Right Then dock.Height = Math.Max(dock.Height, strip.PreferredSize.Height)
+                dock.Height = Math.Max(dock.Height, strip.PreferredSize.Height)
             Next
         End Sub
     End Class

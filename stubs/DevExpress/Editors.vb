@@ -20,14 +20,12 @@ Namespace XtraEditors.Controls
     End Enum
 
     Public Enum TextEditStyles
-        Standard
         DisableTextEditor
         HideTextEditor
     End Enum
 
     Public Enum EditValueChangedFiringMode
         [Default]
-        Buffered
     End Enum
 
     Public Class EditorButtonImageOptions
@@ -37,15 +35,7 @@ Namespace XtraEditors.Controls
     ''' <summary>A button shown at the right of a button editor.</summary>
     Public Class EditorButton
         Public Property Kind As ButtonPredefines
-        Public Property Caption As String = ""
-        Public Property Width As Integer = -1
-        Public Property Enabled As Boolean = True
-        Public Property Visible As Boolean = True
-        Public Property ImageOptions As New EditorButtonImageOptions
         Public Property Shortcut As KeyShortcut
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(kind As ButtonPredefines)
             Me.Kind = kind
@@ -55,20 +45,14 @@ Namespace XtraEditors.Controls
                        imageOptions As EditorButtonImageOptions, shortcut As KeyShortcut, appearance As AppearanceObject, appearanceHovered As AppearanceObject,
                        appearancePressed As AppearanceObject, appearanceDisabled As AppearanceObject, toolTip As String, tag As Object, superTip As Object, toolTipAnchor As ToolTipAnchor)
             Me.Kind = kind
-            Me.Caption = caption
-            Me.Width = width
-            Me.Enabled = enabled
-            Me.Visible = visible
-            If imageOptions IsNot Nothing Then Me.ImageOptions = imageOptions
             Me.Shortcut = shortcut
         End Sub
 
         Friend Function GlyphText() As String
             Select Case Kind
                 Case ButtonPredefines.Delete : Return "×"
-                Case ButtonPredefines.Ellipsis : Return "…"
                 Case ButtonPredefines.Combo : Return "▼"
-                Case Else : Return If(ImageOptions.Image Is Nothing AndAlso Caption = "", "…", Caption)
+                Case Else : Return "…"
             End Select
         End Function
     End Class
@@ -96,23 +80,17 @@ Namespace XtraEditors.Controls
 
     ''' <summary>A column of a lookup's drop-down list (the list shows DisplayMember).</summary>
     Public Class LookUpColumnInfo
-        Public ReadOnly Property FieldName As String
-        Public ReadOnly Property Caption As String
-
         Public Sub New(fieldName As String, caption As String)
-            Me.FieldName = fieldName
-            Me.Caption = caption
         End Sub
 
         Public Sub New(fieldName As String, caption As String, width As Integer, formatType As FormatType, formatString As String, visible As Boolean,
                        alignment As HorzAlignment, sortOrder As Data.ColumnSortOrder, allowSort As DefaultBoolean)
-            Me.New(fieldName, caption)
         End Sub
     End Class
 End Namespace
 
 Namespace XtraEditors.Repository
-    ''' <summary>Mask settings by name: MaskManagerType, MaskManagerSignature ("allowNull=..."), mask (a .NET format string).</summary>
+    ''' <summary>Mask settings by name: MaskManagerType and mask (a .NET format string) are read.</summary>
     Public Class MaskSettings
         Private ReadOnly Values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         Friend Changed As Action
@@ -131,12 +109,6 @@ Namespace XtraEditors.Repository
         Friend ReadOnly Property Mask As String
             Get
                 Return If(Values.ContainsKey("mask"), CStr(Values("mask")), "")
-            End Get
-        End Property
-
-        Friend ReadOnly Property AllowNull As Boolean
-            Get
-                Return Values.ContainsKey("MaskManagerSignature") AndAlso CStr(Values("MaskManagerSignature")).Replace(" ", "").ToLowerInvariant().Contains("allownull=true")
             End Get
         End Property
     End Class
@@ -405,7 +377,6 @@ Namespace XtraEditors
             Dim x = 6
             Dim flags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis
             If AppearanceCaption.Options.UseTextOptions AndAlso AppearanceCaption.TextOptions.HAlignment = HorzAlignment.Center Then flags = flags Or TextFormatFlags.HorizontalCenter
-            If AppearanceCaption.Options.UseTextOptions AndAlso AppearanceCaption.TextOptions.HAlignment = HorzAlignment.Far Then flags = flags Or TextFormatFlags.Right
             Using bold As New Font(Font, FontStyle.Bold)
                 TextRenderer.DrawText(e.Graphics, Text, If(AppearanceCaption.HasFont, AppearanceCaption.Font, bold), New Rectangle(x, band.Y, band.Width - x - 4, band.Height),
                                       If(AppearanceCaption.HasForeColor, AppearanceCaption.ForeColor, Color.FromArgb(32, 40, 48)), flags)
@@ -628,8 +599,7 @@ Namespace XtraEditors
         Friend Overrides Sub ApplyProperties()
             Dim tb = TryCast(Inner, TextBox)
             If tb IsNot Nothing Then
-                Dim style = TryCast(Properties, RepositoryItemButtonEdit)?.TextEditStyle
-                tb.ReadOnly = Properties.ReadOnly OrElse (style.HasValue AndAlso style.Value <> TextEditStyles.Standard)
+                tb.ReadOnly = Properties.ReadOnly
                 tb.MaxLength = If(Properties.MaxLength > 0, Properties.MaxLength, 32767)
                 tb.BorderStyle = If(Properties.BorderStyle = BorderStyles.NoBorder, BorderStyle.None, If(Properties.BorderStyle = BorderStyles.Default, BorderStyle.Fixed3D, BorderStyle.FixedSingle))
             End If
@@ -654,7 +624,7 @@ Namespace XtraEditors
             Dim s = Inner.Text
             Dim m = Properties.MaskSettings
             If Not m.IsNumeric Then Return s
-            If s.Trim() = "" Then Return If(m.AllowNull, Nothing, CObj(0D))
+            If s.Trim() = "" Then Return 0D
             Dim d As Decimal
             If Decimal.TryParse(s, NumberStyles.Number Or NumberStyles.AllowCurrencySymbol, CultureInfo.CurrentCulture, d) Then Return d
             Return EditValue
@@ -711,7 +681,6 @@ Namespace XtraEditors
         End Property
 
         Public Sub PerformClick(button As EditorButton)
-            If button Is Nothing OrElse Not button.Enabled Then Return
             Dim e As New ButtonPressedEventArgs(button)
             RaiseEvent ButtonClick(Me, e)
             Properties.RaiseButtonClick(Me, e)
@@ -725,10 +694,9 @@ Namespace XtraEditors
             Next
             Shown.Clear()
             Shown.AddRange(Properties.Buttons)
-            For Each b In Shown.Where(Function(x) x.Visible).Reverse()
+            For Each b In Shown
                 Dim eb = b
-                Dim btn As New Button With {.Dock = DockStyle.Right, .Width = If(b.Width > 0, b.Width, 24), .Text = If(b.ImageOptions.Image Is Nothing, b.GlyphText(), ""),
-                    .Image = b.ImageOptions.Image, .TabStop = False, .Enabled = b.Enabled, .FlatStyle = FlatStyle.Flat}
+                Dim btn As New Button With {.Dock = DockStyle.Right, .Width = 24, .Text = b.GlyphText(), .TabStop = False, .FlatStyle = FlatStyle.Flat}
                 btn.FlatAppearance.BorderSize = 0
                 AddHandler btn.Click, Sub() PerformClick(eb)
                 Controls.Add(btn)
@@ -737,7 +705,7 @@ Namespace XtraEditors
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             For Each b In Properties.Buttons
-                If b.Shortcut IsNot Nothing AndAlso b.Shortcut.Key <> Keys.None AndAlso b.Shortcut.Key = e.KeyData Then
+                If b.Shortcut IsNot Nothing AndAlso b.Shortcut.Key = e.KeyData Then
                     PerformClick(b)
                     e.Handled = True
                     Return
@@ -857,12 +825,12 @@ Namespace XtraEditors
         End Function
     End Class
 
-    ''' <summary>A combo box of Properties.Items; the value is the chosen item (or the typed text).</summary>
+    ''' <summary>A drop-down list of Properties.Items; the value is the chosen item.</summary>
     Public Class ComboBoxEdit
         Inherits ButtonEdit
 
         Public Sub New()
-            MyBase.New(New RepositoryItemComboBox(), New ComboBox())
+            MyBase.New(New RepositoryItemComboBox(), New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList})
             AddHandler DirectCast(Inner, ComboBox).SelectedIndexChanged, Sub() UserChanged()
         End Sub
 
@@ -875,7 +843,6 @@ Namespace XtraEditors
         Friend Overrides Sub ApplyProperties()
             Dim cb = DirectCast(Inner, ComboBox)
             Syncing = True
-            cb.DropDownStyle = If(Properties.TextEditStyle = TextEditStyles.Standard, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
             cb.Items.Clear()
             cb.Items.AddRange(Properties.Items.ToArray())
             Syncing = False
@@ -883,16 +850,11 @@ Namespace XtraEditors
         End Sub
 
         Protected Overrides Sub Display()
-            Dim cb = DirectCast(Inner, ComboBox)
-            Dim i = Properties.Items.ToList().FindIndex(Function(x) SameValue(x, EditValue))
-            cb.SelectedIndex = i
-            If i < 0 AndAlso cb.DropDownStyle = ComboBoxStyle.DropDown Then cb.Text = Convert.ToString(EditValue)
+            DirectCast(Inner, ComboBox).SelectedIndex = Properties.Items.ToList().FindIndex(Function(x) SameValue(x, EditValue))
         End Sub
 
         Protected Overrides Function ReadInner() As Object
-            Dim cb = DirectCast(Inner, ComboBox)
-            If cb.SelectedIndex >= 0 Then Return cb.SelectedItem
-            Return If(cb.DropDownStyle = ComboBoxStyle.DropDown, cb.Text, Nothing)
+            Return DirectCast(Inner, ComboBox).SelectedItem
         End Function
     End Class
 
@@ -932,11 +894,7 @@ Namespace XtraEditors
         End Sub
 
         Protected Overrides Sub Display()
-            Dim v = EditValue
-            Dim isOn = False
-            If v IsNot Nothing AndAlso Not IsDBNull(v) Then Boolean.TryParse(Convert.ToString(v), isOn)
-            If TypeOf v Is Integer OrElse TypeOf v Is Decimal Then isOn = Convert.ToDecimal(v) <> 0
-            DirectCast(Inner, CheckBox).Checked = isOn
+            DirectCast(Inner, CheckBox).Checked = TypeOf EditValue Is Boolean AndAlso CBool(EditValue)
         End Sub
 
         Protected Overrides Function ReadInner() As Object
@@ -965,7 +923,7 @@ Namespace XtraEditors
                 Return Properties.Items.ToList().FindIndex(Function(i) SameValue(i.Value, EditValue))
             End Get
             Set(value As Integer)
-                EditValue = If(value >= 0 AndAlso value < Properties.Items.Count, Properties.Items(value).Value, Nothing)
+                EditValue = Properties.Items(value).Value
             End Set
         End Property
 
@@ -1019,33 +977,24 @@ Namespace XtraEditors
     ''' </summary>
     Public NotInheritable Class XtraMessageBox
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Dim results As DialogResult()
-            Select Case buttons
-                Case MessageBoxButtons.OKCancel : results = {DialogResult.OK, DialogResult.Cancel}
-                Case MessageBoxButtons.YesNo : results = {DialogResult.Yes, DialogResult.No}
-                Case MessageBoxButtons.YesNoCancel : results = {DialogResult.Yes, DialogResult.No, DialogResult.Cancel}
-                Case Else : results = {DialogResult.OK}
-            End Select
+            Dim results = If(buttons = MessageBoxButtons.OKCancel, {DialogResult.OK, DialogResult.Cancel}, {DialogResult.OK})
             Using f As New XtraForm With {.Name = "XtraMessageBoxForm", .Text = caption, .FormBorderStyle = FormBorderStyle.FixedDialog, .MinimizeBox = False,
                                           .MaximizeBox = False, .ShowInTaskbar = False, .StartPosition = FormStartPosition.CenterScreen}
                 Dim sysIcon = If(icon = MessageBoxIcon.Error, SystemIcons.Error, If(icon = MessageBoxIcon.Warning, SystemIcons.Warning,
-                              If(icon = MessageBoxIcon.Question, SystemIcons.Question, If(icon = MessageBoxIcon.None, Nothing, SystemIcons.Information))))
-                Dim left = 16
-                If sysIcon IsNot Nothing Then
-                    f.Controls.Add(New PictureBox With {.Image = sysIcon.ToBitmap(), .Bounds = New Rectangle(16, 16, 32, 32)})
-                    left = 60
-                End If
+                              If(icon = MessageBoxIcon.Question, SystemIcons.Question, SystemIcons.Information)))
+                f.Controls.Add(New PictureBox With {.Image = sysIcon.ToBitmap(), .Bounds = New Rectangle(16, 16, 32, 32)})
+                Dim left = 60
                 Dim lbl As New LabelControl With {.Name = "lblMessage", .Text = text, .AutoSize = True, .MaximumSize = New Size(480, 0), .Location = New Point(left, 20)}
                 f.Controls.Add(lbl)
                 Dim textSize = lbl.PreferredSize
                 Dim top = Math.Max(56, 20 + textSize.Height + 16)
                 Dim width = Math.Max(left + textSize.Width + 24, results.Length * 92 + 24)
                 For i = 0 To results.Length - 1
-                    Dim b As New SimpleButton With {.Name = "btn" & results(i).ToString(), .Text = results(i).ToString(), .DialogResult = results(i),
+                    Dim b As New SimpleButton With {.Text = results(i).ToString(), .DialogResult = results(i),
                                                     .Bounds = New Rectangle(width - (results.Length - i) * 92, top, 84, 28)}
                     f.Controls.Add(b)
                     If i = 0 Then f.AcceptButton = b
-                    If results(i) = DialogResult.Cancel OrElse results(i) = DialogResult.No Then f.CancelButton = b
+                    If results(i) = DialogResult.Cancel Then f.CancelButton = b
                 Next
                 f.ClientSize = New Size(width, top + 40)
                 Return f.ShowDialog()

@@ -21,12 +21,12 @@ Namespace XtraGrid
         Public Const InvalidRowHandle As Integer = Integer.MinValue
         Friend ReadOnly MainGrid As DataGridView = NewGrid("MainGrid")
         Friend ReadOnly DetailGrid As DataGridView = NewGrid("DetailGrid")
-        Private ReadOnly Footer As New Panel With {.Name = "Footer", .Dock = DockStyle.Bottom, .Height = 24, .Visible = False, .BackColor = Color.FromArgb(245, 247, 250)}
-        Private ReadOnly DetailPanel As New Panel With {.Name = "DetailPanel", .Dock = DockStyle.Bottom, .Height = 200, .Visible = False}
+        Private ReadOnly Footer As New Panel With {.Dock = DockStyle.Bottom, .Height = 24, .Visible = False, .BackColor = Color.FromArgb(245, 247, 250)}
+        Private ReadOnly DetailPanel As New Panel With {.Dock = DockStyle.Bottom, .Height = 200, .Visible = False}
         Private ReadOnly DetailSplitter As New Splitter With {.Dock = DockStyle.Bottom, .Visible = False}
-        Private ReadOnly FindPanel As New Panel With {.Name = "FindPanel", .Dock = DockStyle.Top, .Height = 28, .Visible = False, .Padding = New Padding(4)}
+        Private ReadOnly FindPanel As New Panel With {.Dock = DockStyle.Top, .Height = 28, .Visible = False, .Padding = New Padding(4)}
         Private ReadOnly FindLabel As New Label With {.Dock = DockStyle.Left, .AutoSize = True, .ForeColor = Color.Gray, .TextAlign = ContentAlignment.MiddleLeft}
-        Private ReadOnly FindBox As New TextBox With {.Name = "FindBox", .Dock = DockStyle.Fill}
+        Private ReadOnly FindBox As New TextBox With {.Dock = DockStyle.Fill}
         Private _mainView As BaseView
         Private _dataSource As Object
         Private _init As Integer
@@ -140,7 +140,7 @@ Namespace XtraGrid
             Return If(relationIndex >= 0 AndAlso relationIndex < nodes.Count, nodes(relationIndex), Nothing)
         End Function
 
-        ''' <summary>Binds the detail view to a master row's children and shows them (ExpandMasterRow, GetDetailView).</summary>
+        ''' <summary>Binds the detail view to a master row's children and shows them (GetDetailView).</summary>
         Friend Function ShowDetailOf(master As GridView, handle As Integer, relationIndex As Integer) As GridView
             Dim node = DetailLevel(master, relationIndex)
             If node Is Nothing OrElse Not master.IsDataRow(handle) Then Return Nothing
@@ -432,18 +432,10 @@ Namespace XtraGrid.Views.Grid
             Return If(IsDataRow(rowHandle), Rows(rowHandle).Row, Nothing)
         End Function
 
-        Public Function GetFocusedDataRow() As DataRow
-            Return GetDataRow(FocusedRowHandle)
-        End Function
-
         Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
             Dim r = GetDataRow(rowHandle)
             If r Is Nothing OrElse Not r.Table.Columns.Contains(fieldName) Then Return Nothing
             Return r(fieldName)
-        End Function
-
-        Public Function GetRowCellValue(rowHandle As Integer, column As GridColumn) As Object
-            Return GetRowCellValue(rowHandle, column.FieldName)
         End Function
 
         Public Function GetFocusedRowCellValue(fieldName As String) As Object
@@ -452,7 +444,7 @@ Namespace XtraGrid.Views.Grid
 
         ''' <summary>The cell's value as text, formatted by the column's DisplayFormat.</summary>
         Public Function GetRowCellDisplayText(rowHandle As Integer, column As GridColumn) As String
-            Return column.DisplayFormat.Format(GetRowCellValue(rowHandle, column))
+            Return column.DisplayFormat.Format(GetRowCellValue(rowHandle, column.FieldName))
         End Function
 
         Public Sub SetRowCellValue(rowHandle As Integer, fieldName As String, value As Object)
@@ -505,10 +497,6 @@ Namespace XtraGrid.Views.Grid
             Return GridControl?.ShowDetailOf(Me, rowHandle, relationIndex)
         End Function
 
-        Public Sub ExpandMasterRow(rowHandle As Integer)
-            GridControl?.ShowDetailOf(Me, rowHandle, 0)
-        End Sub
-
         ''' <summary>Writes each column's FieldName, Name, Visible, VisibleIndex and Width.</summary>
         Public Sub SaveLayoutToXml(path As String)
             Dim x = <GridLayout View=<%= Name %>>
@@ -556,8 +544,7 @@ Namespace XtraGrid.Views.Grid
                     Dim dc As DataGridViewColumn
                     Dim be = TryCast(c.ColumnEdit, RepositoryItemButtonEdit)
                     If be IsNot Nothing AndAlso be.Buttons.Count > 0 Then
-                        Dim caption = be.Buttons(0).Caption
-                        dc = New DataGridViewButtonColumn With {.Text = If(caption <> "", caption, "×"), .UseColumnTextForButtonValue = Not bound, .FlatStyle = FlatStyle.Flat}
+                        dc = New DataGridViewButtonColumn With {.Text = "×", .UseColumnTextForButtonValue = Not bound, .FlatStyle = FlatStyle.Flat}
                     Else
                         dc = New DataGridViewTextBoxColumn
                     End If

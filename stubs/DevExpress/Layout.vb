@@ -24,15 +24,11 @@ Namespace XtraLayout.Utils
     Public Enum LayoutVisibility
         Always
         Never
-        OnlyInCustomization
-        OnlyInRuntime
     End Enum
 End Namespace
 
 Namespace XtraLayout
     Public Enum SizeConstraintsType
-        [Default]
-        SupportHorzAlignment
         Custom
     End Enum
 
@@ -93,7 +89,7 @@ Namespace XtraLayout
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get
-                Return If(_selected, TabPages.OfType(Of LayoutControlGroup)().FirstOrDefault())
+                Return _selected
             End Get
             Set(value As LayoutControlGroup)
                 _selected = value
@@ -115,7 +111,7 @@ Namespace XtraLayout
     ''' <summary>
     ''' Places the controls of Root's items: each LayoutControlItem's control at the item's bounds (widths
     ''' stretched to the control's width) after its caption, which is painted; group frames and captions and
-    ''' tab headers are painted, a click on a header switches the tabbed group. Items without any size are stacked.
+    ''' tab headers are painted, a click on a header switches the tabbed group.
     ''' </summary>
     Public Class LayoutControl
         Inherits Control
@@ -136,38 +132,23 @@ Namespace XtraLayout
 
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)
             MyBase.OnLayout(e)
-            If _arranging OrElse Root Is Nothing Then Return
+            If _arranging Then Return
             _arranging = True
             Try
                 Captions.Clear()
                 Headers.Clear()
-                If HasSizes(Root) Then
-                    Place(Root, New Point(Root.Padding.Left, Root.Padding.Top), If(Root.Size.Width > 0, ClientSize.Width / Root.Size.Width, 1.0), True, Root.AppearanceItemCaption)
-                Else
-                    Dim y = 4
-                    For Each li In Root.Items.OfType(Of LayoutControlItem)().Where(Function(i) i.Control IsNot Nothing)
-                        PlaceItem(li, New Rectangle(4, y, ClientSize.Width - 8, Math.Max(li.Control.Height, 20) + 4), True, Root.AppearanceItemCaption)
-                        y += Math.Max(li.Control.Height, 20) + 6
-                    Next
-                End If
+                Place(Root, New Point(Root.Padding.Left, Root.Padding.Top), If(Root.Size.Width > 0, ClientSize.Width / Root.Size.Width, 1.0), True, Root.AppearanceItemCaption)
             Finally
                 _arranging = False
             End Try
             Invalidate()
         End Sub
 
-        Private Shared Function HasSizes(group As BaseLayoutItem) As Boolean
-            Dim g = TryCast(group, LayoutControlGroup)
-            Dim t = TryCast(group, TabbedControlGroup)
-            Dim items = If(g IsNot Nothing, g.Items.AsEnumerable(), If(t IsNot Nothing, t.TabPages.AsEnumerable(), {}))
-            Return items.Any(Function(i) Not i.Size.IsEmpty OrElse HasSizes(i))
-        End Function
-
         Private Sub Place(group As LayoutControlGroup, origin As Point, scale As Double, shown As Boolean, caption As AppearanceObject)
             If group.AppearanceItemCaption.HasFont OrElse group.AppearanceItemCaption.HasForeColor Then caption = group.AppearanceItemCaption
             For Each item In group.Items
                 item.Owner = Me
-                Dim visible = shown AndAlso item.Visibility <> Utils.LayoutVisibility.Never AndAlso item.Visibility <> Utils.LayoutVisibility.OnlyInCustomization
+                Dim visible = shown AndAlso item.Visibility <> Utils.LayoutVisibility.Never
                 Dim r As New Rectangle(origin.X + item.Location.X, origin.Y + item.Location.Y, item.Size.Width, item.Size.Height)
                 Dim sr As New Rectangle(CInt(r.X * scale), r.Y, CInt(r.Width * scale), r.Height)
                 If TypeOf item Is LayoutControlItem Then

@@ -5,7 +5,7 @@ Imports System.Xml.Linq
 
 Namespace XtraReports.UI
     ''' <summary>
-    ''' A report over DataSource (a DataTable or DataView). Its layout is the list of fields to print, in
+    ''' A report over DataSource (a DataTable). Its layout is the list of fields to print, in
     ''' order, kept in an XML file: &lt;XtraReportLayout&gt;&lt;Field Name="..."/&gt;...&lt;/XtraReportLayout&gt;.
     ''' Each row is printed as one label: its fields' values, one text line each; pages follow as needed.
     ''' </summary>
@@ -21,10 +21,8 @@ Namespace XtraReports.UI
         Public Property LayoutFolder As String = ""
 
         Public Sub LoadLayout(path As String)
-            Dim x = XElement.Load(path)
-            If x.Name.LocalName <> "XtraReportLayout" Then Throw New FormatException("Not a report layout: " & path)
             Fields.Clear()
-            Fields.AddRange(x.<Field>.Select(Function(f) f.@Name))
+            Fields.AddRange(XElement.Load(path).<Field>.Select(Function(f) f.@Name))
             _layoutPath = path
         End Sub
 
@@ -34,8 +32,7 @@ Namespace XtraReports.UI
         End Sub
 
         Private Function Table() As DataView
-            Dim t = TryCast(DataSource, DataTable)
-            Return If(t IsNot Nothing, t.DefaultView, TryCast(DataSource, DataView))
+            Return TryCast(DataSource, DataTable)?.DefaultView
         End Function
 
         ''' <summary>Builds the labels: the layout's fields (all columns when it names none) of every row.</summary>
@@ -83,13 +80,11 @@ Namespace XtraReports.UI
         ''' </summary>
         Public Sub ShowDesigner()
             Dim view = Table()
-            Using f As New Form With {.Name = "XtraReportDesignerForm", .Text = If(DisplayName <> "", DisplayName, "Report"), .Size = New Size(360, 480), .StartPosition = FormStartPosition.CenterScreen}
+            Using f As New Form With {.Name = "XtraReportDesignerForm", .Text = DisplayName, .Size = New Size(360, 480), .StartPosition = FormStartPosition.CenterScreen}
                 Dim list As New CheckedListBox With {.Name = "lstFields", .Dock = DockStyle.Fill, .CheckOnClick = True}
-                If view IsNot Nothing Then
-                    For Each c As DataColumn In view.Table.Columns
-                        list.Items.Add(c.ColumnName, Fields.Contains(c.ColumnName))
-                    Next
-                End If
+                For Each c As DataColumn In view.Table.Columns
+                    list.Items.Add(c.ColumnName, Fields.Contains(c.ColumnName))
+                Next
                 Dim save As New Button With {.Name = "btnSave", .Text = "Save", .Dock = DockStyle.Bottom, .Height = 32}
                 AddHandler save.Click, Sub()
                                            Fields.Clear()

@@ -1,4 +1,4 @@
-' Stand-in for DevExpress XtraTab: a TabControl whose page change raises SelectedPageChanged with the previous and the new page.
+' Stand-in for DevExpress XtraTab: a TabControl whose page change raises SelectedPageChanged.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -6,13 +6,6 @@ Imports DevExpress.XtraEditors.Controls
 Namespace XtraTab
     Public Class TabPageChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly Property PrevPage As XtraTabPage
-        Public ReadOnly Property Page As XtraTabPage
-
-        Public Sub New(prevPage As XtraTabPage, page As XtraTabPage)
-            Me.PrevPage = prevPage
-            Me.Page = page
-        End Sub
     End Class
 
     Public Class PageAppearance
@@ -24,7 +17,6 @@ Namespace XtraTab
     Public Class XtraTabControl
         Inherits TabControl
         Implements ISupportInitialize
-        Private _prev As XtraTabPage
         Private _init As Integer
         Public ReadOnly Property AppearancePage As New PageAppearance
         Public Property BorderStyle As BorderStyles
@@ -44,16 +36,7 @@ Namespace XtraTab
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
-            Dim page = SelectedTabPage
-            If page Is _prev Then Return
-            Dim prev = _prev
-            _prev = page
-            If _init = 0 Then RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(prev, page))
-        End Sub
-
-        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
-            MyBase.OnControlAdded(e)
-            If _prev Is Nothing Then _prev = SelectedTabPage
+            If _init = 0 Then RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

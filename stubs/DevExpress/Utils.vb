@@ -1,27 +1,21 @@
 ' Stand-in for DevExpress Utils, Data and LookAndFeel: appearances, format settings, enums, SVG images, skin colours.
 Imports System.Globalization
-Imports System.Xml
 
 Namespace Utils
     Public Enum FormatType
         None
         Numeric
         DateTime
-        Custom
     End Enum
 
     Public Enum HorzAlignment
         [Default]
-        Near
         Center
         Far
     End Enum
 
     Public Enum VertAlignment
-        [Default]
-        Top
         Center
-        Bottom
     End Enum
 
     Public Enum DefaultBoolean
@@ -32,8 +26,6 @@ Namespace Utils
 
     Public Enum ToolTipAnchor
         [Default]
-        [Object]
-        Cursor
     End Enum
 
     ''' <summary>A key combination that triggers an editor button.</summary>
@@ -45,12 +37,9 @@ Namespace Utils
         End Sub
     End Class
 
-    ''' <summary>Types that layout files may name; kept for the report loader.</summary>
+    ''' <summary>Types that layout files may name (the report layout names none).</summary>
     Public NotInheritable Class DeserializationSettings
-        Friend Shared ReadOnly Trusted As New HashSet(Of Type)
-
         Public Shared Sub RegisterTrustedClass(t As Type)
-            Trusted.Add(t)
         End Sub
     End Class
 
@@ -63,7 +52,6 @@ Namespace Utils
             If value Is Nothing OrElse IsDBNull(value) Then Return ""
             If FormatType = FormatType.None OrElse String.IsNullOrEmpty(FormatString) Then Return Convert.ToString(value)
             Try
-                If FormatString.Contains("{0") Then Return String.Format(FormatString, value)
                 If FormatType = FormatType.Numeric AndAlso Not TypeOf value Is IFormattable Then value = Convert.ToDecimal(value)
                 Dim f = TryCast(value, IFormattable)
                 If f IsNot Nothing Then Return f.ToString(FormatString, CultureInfo.CurrentCulture)
@@ -172,9 +160,8 @@ Namespace Utils
         End Sub
 
         Friend Function Alignment() As DataGridViewContentAlignment
-            Dim v = If(TextOptions.VAlignment = VertAlignment.Top, 0, If(TextOptions.VAlignment = VertAlignment.Bottom, 2, 1))
             Dim h = If(TextOptions.HAlignment = HorzAlignment.Center, 1, If(TextOptions.HAlignment = HorzAlignment.Far, 2, 0))
-            Return CType(1 << (v * 4 + h), DataGridViewContentAlignment)
+            Return CType(16 << h, DataGridViewContentAlignment) ' middle row
         End Function
     End Class
 
@@ -182,7 +169,7 @@ Namespace Utils
         Inherits AppearanceObject
     End Class
 
-    ''' <summary>A list that tells its owner when it changes.</summary>
+    ''' <summary>A list that tells its owner when an item is added.</summary>
     Public Class ItemCollection(Of T)
         Inherits ObjectModel.Collection(Of T)
         Friend Changed As Action
@@ -195,16 +182,6 @@ Namespace Utils
 
         Protected Overrides Sub InsertItem(index As Integer, item As T)
             MyBase.InsertItem(index, item)
-            Changed?.Invoke()
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            Changed?.Invoke()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
             Changed?.Invoke()
         End Sub
     End Class
@@ -241,20 +218,17 @@ Namespace Utils
 End Namespace
 
 Namespace Utils.Svg
+    ''' <summary>An SVG image, held only: nothing draws it.</summary>
     ''' <summary>An SVG image: the parsed document of the SVG text it was read from.</summary>
     Public Class SvgImage
-        Private ReadOnly Document As XmlDocument
-
-        Private Sub New(doc As XmlDocument)
-            Document = doc
-        End Sub
+        Private ReadOnly Document As New Xml.XmlDocument()
 
         ''' <summary>Reads SVG text; malformed XML or a root other than svg throws.</summary>
         Public Shared Function FromStream(stream As IO.Stream) As SvgImage
-            Dim doc As New XmlDocument()
-            doc.Load(stream)
-            If doc.DocumentElement.LocalName <> "svg" Then Throw New FormatException("The stream does not hold an SVG image.")
-            Return New SvgImage(doc)
+            Dim Image As New SvgImage()
+            Image.Document.Load(stream)
+            If Image.Document.DocumentElement.LocalName <> "svg" Then Throw New FormatException("The stream does not hold an SVG image.")
+            Return Image
         End Function
     End Class
 End Namespace
@@ -267,8 +241,6 @@ Namespace Data
 
     Public Enum ColumnSortOrder
         None
-        Ascending
-        Descending
     End Enum
 End Namespace
 

@@ -8,15 +8,12 @@ Imports Npgsql
 Module Program
   Public PgConn As String
 
-  ' Created in public when missing: T-SQL string '+', a string compared with an int as a number, and
-  ' OBJECT_ID('db..T', 'U') (NULL when the table does not exist).
+  ' Created in public when missing: T-SQL string '+' and OBJECT_ID('db..T', 'U') (NULL when the
+  ' table does not exist).
   Const Compat = "DO $d$ BEGIN " &
     "IF to_regprocedure('public.object_id(text,text)') IS NULL THEN " &
-    "CREATE FUNCTION public.object_id(text, text DEFAULT NULL) RETURNS int LANGUAGE sql STABLE AS $$ SELECT to_regclass(" &
-    "regexp_replace(regexp_replace(replace(replace($1, '[', ''), ']', ''), '^dbo\.', '', 'i'), '\.(dbo)?\.', '.', 'i'))::oid::int $$; END IF; " &
-    "IF to_regoperator('public.=(text,integer)') IS NULL THEN " &
-    "CREATE FUNCTION public.text_eq_int(text, int) RETURNS bool LANGUAGE sql IMMUTABLE AS $$ SELECT $1::int = $2 $$; " &
-    "CREATE OPERATOR public.= (LEFTARG = text, RIGHTARG = int, FUNCTION = public.text_eq_int); END IF; " &
+    "CREATE FUNCTION public.object_id(text, text) RETURNS int LANGUAGE sql STABLE AS $$ SELECT to_regclass(" &
+    "replace($1, '..', '.'))::oid::int $$; END IF; " &
     "IF to_regoperator('public.+(text,text)') IS NULL THEN " &
     "CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = textcat); END IF; END $d$"
 

@@ -60,34 +60,27 @@ Public Class TdsOut
     Done(&HFD, 0, 0, 0)
   End Sub
 
-  Sub ErrorTok(n As Integer, msg As String)
-    If msg.Length > 2000 Then msg = msg.Substring(0, 2000)
-    U8(&HAA) : U16(15 + 2 * msg.Length + 2 * 6) : I32(n) : U8(1) : U8(16)
+  Sub ErrorTok(msg As String)
+    U8(&HAA) : U16(15 + 2 * msg.Length + 2 * 6) : I32(50000) : U8(1) : U8(16)
     U16(msg.Length) : Raw(Encoding.Unicode.GetBytes(msg)) : BStr("SQLPG1") : BStr("") : I32(1)
   End Sub
 
-  ' COLMETADATA, ROWs and DONE of one statement. Rows are buffered, so string width and decimal
-  ' scale follow the values: scale at most 28 and all digits within 28, as a .NET Decimal holds.
+  ' COLMETADATA, ROWs and DONE of one statement. Rows are buffered, so decimal scale follows the
+  ' values: scale at most 28 and all digits within 28, as a .NET Decimal holds.
   Sub Result(r As QResult, tok As Integer)
     If r.Names Is Nothing Then
       If r.Cmd <> 0 AndAlso r.Affected >= 0 Then Done(tok, &H11, r.Cmd, r.Affected) Else Done(tok, 1, 0, 0)
       Return
     End If
-    Dim n = r.Names.Length, kind(n - 1) As Char, scale(n - 1) As Integer, big(n - 1) As Boolean
+    Dim n = r.Names.Length, kind(n - 1) As Char, scale(n - 1) As Integer
     For c = 0 To n - 1
       kind(c) = KindOf(r.Types(c).Name)
       Dim sc = 0, digits = 0
       For Each row In r.Rows
         Dim v = row(c)
-        If v Is DBNull.Value Then Continue For
-        If kind(c) = "d"c Then
-          sc = Math.Max(sc, (Decimal.GetBits(CDec(v))(3) >> 16) And 255)
-          digits = Math.Max(digits, Decimal.Truncate(Math.Abs(CDec(v))).ToString().Length)
-        ElseIf kind(c) = "s"c Then
-          big(c) = big(c) OrElse Text(v).Length > 4000
-        ElseIf kind(c) = "x"c Then
-          big(c) = big(c) OrElse CType(v, Byte()).Length > 8000
-        End If
+        If v Is DBNull.Value OrElse kind(c) <> "d"c Then Continue For
+        sc = Math.Max(sc, (Decimal.GetBits(CDec(v))(3) >> 16) And 255)
+        digits = Math.Max(digits, Decimal.Truncate(Math.Abs(CDec(v))).ToString().Length)
       Next
       scale(c) = Math.Max(0, Math.Min(sc, 28 - digits))
     Next
@@ -97,34 +90,28 @@ Public Class TdsOut
       Select Case kind(c)
         Case "2"c, "4"c, "8"c : U8(&H26) : U8(AscW(kind(c)) - 48)
         Case "d"c : U8(&H6A) : U8(17) : U8(38) : U8(scale(c))
-        Case "f"c : U8(&H6D) : U8(8)
-        Case "b"c : U8(&H68) : U8(1)
         Case "t"c : U8(&H6F) : U8(8)
-        Case "x"c : U8(&HA5) : U16(If(big(c), &HFFFF, 8000))
-        Case Else : U8(&HE7) : U16(If(big(c), &HFFFF, 8000)) : Raw(Collation)
+        Case Else : U8(&HE7) : U16(8000) : Raw(Collation)
       End Select
-      BStr(If(r.Names(c).Length > 128, r.Names(c).Substring(0, 128), r.Names(c)))
+      BStr(r.Names(c))
     Next
     For Each row In r.Rows
       U8(&HD1)
       For c = 0 To n - 1
-        Value(kind(c), scale(c), big(c), row(c))
+        Value(kind(c), scale(c), row(c))
       Next
     Next
     Done(tok, &H11, &HC1, r.Rows.Count)
   End Sub
 
-  ' Result type by .NET type: 2/4/8 INTN, d DECIMALN, f FLTN, b BITN, t DATETIMN, x VARBINARY, s NVARCHAR.
+  ' Result type by .NET type: 2/4/8 INTN, d DECIMALN, t DATETIMN, s NVARCHAR.
   Shared Function KindOf(typeName As String) As Char
     Select Case typeName
       Case "Int16" : Return "2"c
       Case "Int32" : Return "4"c
       Case "Int64" : Return "8"c
       Case "Decimal" : Return "d"c
-      Case "Double", "Single" : Return "f"c
-      Case "Boolean" : Return "b"c
-      Case "DateTime", "DateOnly" : Return "t"c
-      Case "Byte[]" : Return "x"c
+      Case "DateTime" : Return "t"c
     End Select
     Return "s"c
   End Function
@@ -133,13 +120,9 @@ Public Class TdsOut
     Return Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)
   End Function
 
-  Sub Value(kind As Char, scale As Integer, big As Boolean, v As Object)
+  Sub Value(kind As Char, scale As Integer, v As Object)
     If v Is DBNull.Value Then
-      If kind = "s"c OrElse kind = "x"c Then
-        If big Then I64(-1) Else U16(&HFFFF)
-      Else
-        U8(0)
-      End If
+      If kind = "s"c Then U16(&HFFFF) Else U8(0)
       Return
     End If
     Select Case kind
@@ -151,22 +134,14 @@ Public Class TdsOut
         For k = 1 To scale : m *= 10D : Next
         Dim bits = Decimal.GetBits(Decimal.Truncate(Math.Abs(d) * m))
         U8(17) : U8(If(d < 0, 0, 1)) : I32(bits(0)) : I32(bits(1)) : I32(bits(2)) : I32(0)
-      Case "f"c : U8(8) : Raw(BitConverter.GetBytes(CDbl(v)))
-      Case "b"c : U8(1) : U8(If(CBool(v), 1, 0))
       Case "t"c
-        Dim t = If(TypeOf v Is DateOnly, CType(v, DateOnly).ToDateTime(TimeOnly.MinValue), CDate(v))
+        Dim t = CDate(v)
         Dim days = (t.Date - New DateTime(1900, 1, 1)).Days, t300 = CLng(Math.Round(t.TimeOfDay.Ticks * 3 / 100000.0))
         If t300 >= 25920000 Then days += 1 : t300 = 0
         U8(8) : I32(days) : I32(CInt(t300))
       Case Else
-        Dim b = If(kind = "x"c, CType(v, Byte()), Encoding.Unicode.GetBytes(Text(v)))
-        If Not big Then
-          U16(b.Length) : Raw(b)
-        Else
-          I64(b.Length)
-          If b.Length > 0 Then I32(b.Length) : Raw(b)
-          I32(0)
-        End If
+        Dim b = Encoding.Unicode.GetBytes(Text(v))
+        U16(b.Length) : Raw(b)
     End Select
   End Sub
 End Class
@@ -188,10 +163,6 @@ Public Class Rd
     Pos += 2 : Return BitConverter.ToUInt16(P, Pos - 2)
   End Function
 
-  Function I32() As Integer
-    Pos += 4 : Return BitConverter.ToInt32(P, Pos - 4)
-  End Function
-
   Function Bytes(n As Integer) As Byte()
     Dim b(n - 1) As Byte
     Array.Copy(P, Pos, b, 0, n) : Pos += n
@@ -206,21 +177,16 @@ Public Class Rd
   Function Value() As Object
     Dim t = U8(), b As Byte(), n As Integer
     Select Case t
-      Case &H26, &H68, &H6D, &H6F, &H6E, &H24 ' INTN BITN FLTN DATETIMN MONEYN GUID
+      Case &H26, &H68, &H6F ' INTN BITN DATETIMN
         U8() : n = U8()
         If n = 0 Then Return DBNull.Value
         b = Bytes(n)
         Select Case t
-          Case &H26 : Return If(n = 8, CObj(BitConverter.ToInt64(b, 0)), If(n = 4, CObj(BitConverter.ToInt32(b, 0)), If(n = 2, CObj(BitConverter.ToInt16(b, 0)), CShort(b(0)))))
+          Case &H26 : Return BitConverter.ToInt32(b, 0)
           Case &H68 : Return b(0) <> 0
-          Case &H6D : Return If(n = 8, BitConverter.ToDouble(b, 0), BitConverter.ToSingle(b, 0))
-          Case &H6E : Return If(n = 8, CDec(CLng(BitConverter.ToInt32(b, 0)) << 32 Or BitConverter.ToUInt32(b, 4)), CDec(BitConverter.ToInt32(b, 0))) / 10000D
-          Case &H24 : Return New Guid(b)
         End Select
-        Dim d = New DateTime(1900, 1, 1)
-        If n = 4 Then Return d.AddDays(BitConverter.ToUInt16(b, 0)).AddMinutes(BitConverter.ToUInt16(b, 2))
-        Return d.AddDays(BitConverter.ToInt32(b, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(b, 4) * 10 / 3.0))
-      Case &H6A, &H6C ' DECIMALN NUMERICN
+        Return New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(b, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(b, 4) * 10 / 3.0))
+      Case &H6C ' NUMERICN
         U8() : U8()
         Dim sc = U8()
         n = U8()
@@ -228,43 +194,12 @@ Public Class Rd
         Dim positive = U8() = 1, m(15) As Byte
         Array.Copy(Bytes(n - 1), m, n - 1)
         Return New Decimal(BitConverter.ToInt32(m, 0), BitConverter.ToInt32(m, 4), BitConverter.ToInt32(m, 8), Not positive, CByte(sc))
-      Case &HE7, &HA7, &HEF, &HAF, &HA5, &HAD ' (N)VARCHAR (N)CHAR VARBINARY BINARY
-        Dim max = U16()
-        If t <> &HA5 AndAlso t <> &HAD Then Bytes(5)
-        If max = &HFFFF Then
-          If BitConverter.ToInt64(Bytes(8), 0) = -1 Then Return DBNull.Value
-          Dim ms As New MemoryStream
-          n = I32()
-          While n > 0
-            ms.Write(Bytes(n), 0, n) : n = I32()
-          End While
-          b = ms.ToArray()
-        Else
-          n = U16()
-          If n = &HFFFF Then Return DBNull.Value
-          b = Bytes(n)
-        End If
-      Case &H63, &H23, &H22 ' NTEXT TEXT IMAGE
-        I32()
-        If t <> &H22 Then Bytes(5)
-        n = I32()
-        If n = -1 Then Return DBNull.Value
-        b = Bytes(n)
-      Case &H28, &H29, &H2A ' DATE TIME DATETIME2
-        Dim sc = If(t = &H28, 0, U8())
-        n = U8()
-        If n = 0 Then Return DBNull.Value
-        b = Bytes(n)
-        Dim tn = If(t = &H28, 0, If(t = &H29, n, n - 3)), ticks = 0L
-        For k = tn - 1 To 0 Step -1 : ticks = ticks * 256 + b(k) : Next
-        For k = sc To 6 : ticks *= 10 : Next
-        If t = &H29 Then Return TimeSpan.FromTicks(ticks)
-        Return New DateTime(1, 1, 1).AddDays(b(tn) + 256 * b(tn + 1) + 65536 * b(tn + 2)).AddTicks(ticks)
-      Case Else
-        Throw New SqlErr(8016, "Parameter type 0x" & Hex(t) & " is not supported.")
+      Case Else ' NVARCHAR
+        U16() : Bytes(5)
+        n = U16()
+        If n = &HFFFF Then Return DBNull.Value
+        Return Encoding.Unicode.GetString(Bytes(n))
     End Select
-    If t = &HA5 OrElse t = &HAD OrElse t = &H22 Then Return b
-    Return If(t = &HE7 OrElse t = &HEF OrElse t = &H63, Encoding.Unicode.GetString(b), Encoding.Latin1.GetString(b))
   End Function
 End Class
 
@@ -291,14 +226,11 @@ Public Class Session
             o.Raw({0, 0, 21, 0, 6, 1, 0, 27, 0, 1, 2, 0, 28, 0, 1, 4, 0, 29, 0, 1, &HFF, 15, 0, 7, &HD0, 0, 0, 2, 0, 0})
           Case 16
             Login(p, o)
-          Case 6 ' attention
-            o.Done(&HFD, &H20, 0, 0)
           Case Else
-            If (status And &H18) <> 0 Then Eng.Reset((status And 8) <> 0) : o.Env(18, {}, {})
+            If (status And &H18) <> 0 Then Eng.Reset() : o.Env(18, {}, {})
             Request(typ, p, o)
         End Select
         Send(o.Ms.ToArray())
-        If Eng Is Nothing AndAlso typ = 16 Then Exit Do
       Loop
     Catch ex As Exception
       If TypeOf ex IsNot IOException Then Console.Error.WriteLine(ex.Message)
@@ -345,18 +277,11 @@ Public Class Session
 
   ' LOGIN7: any user is accepted; the database field sets the search path.
   Sub Login(p As Byte(), o As TdsOut)
-    Dim ps = BitConverter.ToInt32(p, 8)
     Dim db = Encoding.Unicode.GetString(p, BitConverter.ToUInt16(p, 68), 2 * BitConverter.ToUInt16(p, 70))
-    If db = "" Then db = "master"
-    Try
-      Dim c As New NpgsqlConnection(PgConn)
-      c.Open()
-      Eng = New Engine(c, db)
-    Catch ex As Exception
-      o.ErrorTok(18456, "Login failed: " & ex.Message) : o.Done(&HFD, 2, 0, 0)
-      Return
-    End Try
-    PacketSize = If(ps >= 512 AndAlso ps <= 32767, ps, 4096)
+    Dim c As New NpgsqlConnection(PgConn)
+    c.Open()
+    Eng = New Engine(c, db)
+    PacketSize = BitConverter.ToInt32(p, 8)
     o.LoginAck(db, PacketSize)
   End Sub
 
@@ -379,20 +304,16 @@ Public Class Session
       End Select
     Catch ex As Exception
       Dim pg = TryCast(ex, PostgresException)
-      Dim n = If(TypeOf ex Is SqlErr, CType(ex, SqlErr).Number, 50000)
-      If pg IsNot Nothing Then n = If(pg.SqlState = "23505", 2627, If(pg.SqlState = "42P01", 208, If(pg.SqlState = "42703", 207, If(pg.SqlState = "22P02", 245, 50000))))
-      o.ErrorTok(n, If(pg IsNot Nothing, pg.MessageText, ex.Message))
+      o.ErrorTok(If(pg IsNot Nothing, pg.MessageText, ex.Message))
       o.Done(If(typ = 3, &HFE, &HFD), 2, 0, 0)
     End Try
   End Sub
 
   ' sp_executesql: @stmt, @params, then the parameter values.
   Sub Rpc(rd As Rd, o As TdsOut)
-    Dim nl = rd.U16(), proc = If(nl = &HFFFF, rd.U16().ToString(), rd.Str(nl))
-    rd.U16()
-    If proc <> "10" AndAlso Not proc.ToLowerInvariant().EndsWith("sp_executesql") Then Throw New SqlErr(2812, "Could not find stored procedure '" & proc & "'.")
+    rd.Pos += 6 ' procedure id and option flags
     Dim prms As New Dictionary(Of String, Object), sql = "", k = 0
-    While rd.Pos < rd.P.Length AndAlso rd.P(rd.Pos) < &H80
+    While rd.Pos < rd.P.Length
       Dim name = rd.Str(rd.U8())
       rd.U8()
       Dim v = rd.Value()

@@ -10,14 +10,14 @@ Public Class Tok
 End Class
 
 Public Class Stmt
-  Public Kind As Char = "S"c ' S plain, I IF, B BEGIN..END block
-  Public Toks As New List(Of Tok), Cond As New List(Of Tok), Block As New List(Of Stmt)
-  Public Body, Other As Stmt
+  Public Kind As Char = "S"c ' S plain, I IF
+  Public Toks As New List(Of Tok), Cond As New List(Of Tok)
+  Public Body As Stmt
 End Class
 
 Public Module Tsql
-  ReadOnly Hints As New HashSet(Of String) From {"NOLOCK", "UPDLOCK", "HOLDLOCK", "ROWLOCK", "PAGLOCK", "TABLOCK", "TABLOCKX", "XLOCK", "READPAST", "NOWAIT", "READUNCOMMITTED", "READCOMMITTED", "REPEATABLEREAD", "SERIALIZABLE"}
-  ReadOnly Starts As New HashSet(Of String) From {"SELECT", "INSERT", "UPDATE", "DELETE", "DECLARE", "SET", "IF", "WITH", "CREATE", "DROP", "ALTER", "USE", "EXEC", "EXECUTE", "TRUNCATE", "PRINT", "BEGIN", "COMMIT", "ROLLBACK", "RETURN"}
+  ReadOnly Hints As New HashSet(Of String) From {"NOLOCK", "UPDLOCK", "HOLDLOCK"}
+  ReadOnly Starts As New HashSet(Of String) From {"SELECT", "INSERT", "UPDATE", "DELETE"}
   ' String columns of created tables sort and upper-case as a Turkish SQL Server collation does.
   Const TrCollate = " COLLATE ""tr-x-icu"""
 
@@ -29,8 +29,6 @@ Public Module Tsql
       If Char.IsWhiteSpace(c) Then
       ElseIf c = "-"c AndAlso nx = "-"c Then
         j = s.IndexOf(ChrW(10), i) : If j < 0 Then j = s.Length
-      ElseIf c = "/"c AndAlso nx = "*"c Then
-        j = s.IndexOf("*/", i + 2) : j = If(j < 0, s.Length, j + 2)
       ElseIf c = "'"c OrElse ("Nn".Contains(c) AndAlso nx = "'"c) Then
         Dim st = If(c = "'"c, i, j) ' N'...' becomes '...'
         j = st + 1
@@ -39,18 +37,13 @@ Public Module Tsql
         End While
         j = Math.Min(j + 1, s.Length)
         r.Add(New Tok(s.Substring(st, j - st), "s"c))
-      ElseIf c = "["c OrElse c = """"c Then
-        j = s.IndexOf(If(c = "["c, "]"c, """"c), j) : If j < 0 Then j = s.Length
-        r.Add(New Tok(s.Substring(i + 1, j - i - 1), "w"c))
-        j += 1
       ElseIf Char.IsDigit(c) Then
-        While j < s.Length AndAlso (Char.IsDigit(s(j)) OrElse s(j) = "."c) : j += 1 : End While
+        While j < s.Length AndAlso Char.IsDigit(s(j)) : j += 1 : End While
         r.Add(New Tok(s.Substring(i, j - i), "n"c))
-      ElseIf Char.IsLetter(c) OrElse "_@#".Contains(c) Then
-        While j < s.Length AndAlso (Char.IsLetterOrDigit(s(j)) OrElse "_@#$".Contains(s(j))) : j += 1 : End While
+      ElseIf Char.IsLetter(c) OrElse "_@".Contains(c) Then
+        While j < s.Length AndAlso (Char.IsLetterOrDigit(s(j)) OrElse s(j) = "_"c) : j += 1 : End While
         r.Add(New Tok(s.Substring(i, j - i), If(c = "@"c, "v"c, "w"c)))
       Else
-        If j < s.Length AndAlso {"<>", "<=", ">=", "!=", "::", "||"}.Contains(s.Substring(i, 2)) Then j += 1
         r.Add(New Tok(s.Substring(i, j - i), "p"c))
       End If
       i = j
@@ -58,15 +51,13 @@ Public Module Tsql
     Return Clean(r)
   End Function
 
-  ' Drops table hints and the dbo schema: db..T and db.dbo.T become db.T, dbo.T becomes T.
+  ' Drops table hints: db..T becomes db.T.
   Function Clean(t As List(Of Tok)) As List(Of Tok)
     Dim r As New List(Of Tok), i = 0
     While i < t.Count
       Dim x = t(i), e = HintEnd(t, If(x.U = "WITH", i + 1, i))
       If e > 0 Then
         i = e
-      ElseIf x.U = "DBO" AndAlso i + 1 < t.Count AndAlso t(i + 1).T = "." Then
-        i += 1
       ElseIf Not (x.T = "." AndAlso r.Count > 0 AndAlso r(r.Count - 1).T = ".") Then
         r.Add(x)
       End If
@@ -93,38 +84,13 @@ Public Module Tsql
     Return 0
   End Function
 
-  ' Whether one of the words occurs at depth 0 after the first token.
-  Function HasTop(cur As List(Of Tok), ParamArray w As String()) As Boolean
-    Dim d = 0
-    For k = 1 To cur.Count - 1
-      If d = 0 AndAlso cur(k).K = "w"c AndAlso w.Contains(cur(k).U) Then Return True
-      d += Depth(cur(k))
-    Next
-    Return False
-  End Function
-
-  ' Whether x (at depth 0) begins a new statement after the tokens in cur.
+  ' Whether x (at depth 0) begins a new statement after the tokens in cur; a WITH query runs to the batch's end.
   Function IsStart(x As Tok, cur As List(Of Tok)) As Boolean
-    If x.K <> "w"c OrElse Not Starts.Contains(x.U) Then Return False
-    Dim f = cur(0).U, p = cur(cur.Count - 1).U
-    If p = "ON" OrElse p = "AS" Then Return False
-    Dim main = f <> "WITH" OrElse HasTop(cur, "SELECT", "INSERT", "UPDATE", "DELETE")
-    Select Case x.U
-      Case "SELECT"
-        If p = "UNION" OrElse p = "ALL" OrElse p = "EXCEPT" OrElse p = "INTERSECT" Then Return False
-        Return If(f = "INSERT", HasTop(cur, "VALUES", "SELECT"), main)
-      Case "INSERT", "UPDATE", "DELETE" : Return main
-      Case "SET" : Return f <> "UPDATE" AndAlso Not (f = "WITH" AndAlso HasTop(cur, "UPDATE"))
-      Case "DROP" : Return f <> "ALTER"
-      Case "IF" : Return Not (f = "DROP" AndAlso cur.Count = 2) ' DROP TABLE IF EXISTS
-    End Select
-    Return True
+    Return x.K = "w"c AndAlso Starts.Contains(x.U) AndAlso cur(0).U <> "WITH"
   End Function
 
-  ' Reads one statement starting at i; Nothing at the end of the batch.
+  ' Reads one statement starting at i.
   Function ParseOne(t As List(Of Tok), ByRef i As Integer) As Stmt
-    While i < t.Count AndAlso t(i).T = ";" : i += 1 : End While
-    If i >= t.Count Then Return Nothing
     Dim st As New Stmt, d = 0
     If t(i).U = "IF" Then
       st.Kind = "I"c : i += 1
@@ -132,24 +98,12 @@ Public Module Tsql
         d += Depth(t(i)) : st.Cond.Add(t(i)) : i += 1
       End While
       st.Body = ParseOne(t, i)
-      While i < t.Count AndAlso t(i).T = ";" : i += 1 : End While
-      If i < t.Count AndAlso t(i).U = "ELSE" Then i += 1 : st.Other = ParseOne(t, i)
-      Return st
-    End If
-    If t(i).U = "BEGIN" AndAlso Not (i + 1 < t.Count AndAlso t(i + 1).U.StartsWith("TRAN")) Then
-      st.Kind = "B"c : i += 1
-      Do
-        While i < t.Count AndAlso t(i).T = ";" : i += 1 : End While
-        If i >= t.Count OrElse t(i).U = "END" Then Exit Do
-        st.Block.Add(ParseOne(t, i))
-      Loop
-      i += 1
       Return st
     End If
     st.Toks.Add(t(i)) : d = Depth(t(i)) : i += 1
     While i < t.Count
       Dim x = t(i)
-      If d = 0 AndAlso (x.T = ";" OrElse x.U = "ELSE" OrElse x.U = "END" OrElse IsStart(x, st.Toks)) Then Exit While
+      If d = 0 AndAlso IsStart(x, st.Toks) Then Exit While
       d += Depth(x) : st.Toks.Add(x) : i += 1
     End While
     Return st
@@ -169,17 +123,15 @@ Public Module Tsql
   Function Translate(src As List(Of Tok), names As List(Of String)) As String
     Dim t As New List(Of Tok)(src)
     For k = t.Count - 2 To 1 Step -1 ' TOP n -> LIMIT n at the end of that SELECT
-      If t(k).U = "TOP" AndAlso (t(k - 1).U = "SELECT" OrElse t(k - 1).U = "DISTINCT") Then
-        Dim paren = t(k + 1).T = "("
-        Dim n = t(If(paren, k + 2, k + 1)), last = If(paren, k + 3, k + 1)
-        Dim j = last + 1, d = 0
+      If t(k).U = "TOP" AndAlso t(k - 1).U = "SELECT" Then
+        Dim n = t(k + 1), j = k + 2, d = 0
         While j < t.Count
           d += If(t(j).T = "(", 1, If(t(j).T = ")", -1, 0))
           If d < 0 Then Exit While
           j += 1
         End While
         t.InsertRange(j, {New Tok("LIMIT", "w"c), n})
-        t.RemoveRange(k, last - k + 1)
+        t.RemoveRange(k, 2)
       End If
     Next
     Dim create = t.Count > 1 AndAlso t(0).U = "CREATE" AndAlso t(1).U = "TABLE"
@@ -194,11 +146,9 @@ Public Module Tsql
       ElseIf x.K = "w"c Then
         If x.U = "ISNULL" AndAlso nx = "(" Then
           s = "COALESCE"
-        ElseIf (x.U = "OUTER" OrElse x.U = "CROSS") AndAlso nx = "APPLY" Then
-          s = If(x.U = "OUTER", "LEFT", "INNER") & " JOIN LATERAL" : i += 1
-          Dim m = CloseOf(t, i + 1) + 1
-          If m < t.Count AndAlso t(m).U = "AS" Then m += 1
-          onTrue.Add(m)
+        ElseIf x.U = "OUTER" AndAlso nx = "APPLY" Then
+          s = "LEFT JOIN LATERAL" : i += 1
+          onTrue.Add(CloseOf(t, i + 1) + 1)
         ElseIf pv IsNot Nothing AndAlso ((create AndAlso pv.K = "w"c) OrElse pv.U = "AS") Then
           s = If(MapType(t, i, create), s)
         End If
@@ -218,11 +168,11 @@ Public Module Tsql
     Dim arg = If(hasArg, t(i + 2).U, Nothing), after = If(hasArg, i + 4, i + 1)
     If Not create AndAlso (after >= t.Count OrElse t(after).T <> ")") Then Return Nothing
     Select Case u
-      Case "VARCHAR", "NVARCHAR", "CHAR", "NCHAR", "TEXT", "NTEXT"
-        r = If(arg Is Nothing OrElse arg = "MAX" OrElse u.EndsWith("TEXT"), "text", If(u.Contains("VAR"), "varchar(", "char(") & arg & ")")
+      Case "VARCHAR", "NVARCHAR"
+        r = If(arg Is Nothing, "text", "varchar(" & arg & ")")
         If create Then r &= TrCollate
-      Case "DATETIME", "SMALLDATETIME" : r = "timestamp(3)"
-      Case "BIT", "TINYINT" : r = "smallint"
+      Case "DATETIME" : r = "timestamp(3)"
+      Case "BIT" : r = "smallint"
       Case Else : Return Nothing
     End Select
     If hasArg Then i += 3

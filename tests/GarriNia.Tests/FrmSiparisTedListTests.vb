@@ -31,7 +31,8 @@ Public Class FrmSiparisTedListTests
     <Fact>
     Public Sub NetsisListsFromNetsisTables()
         Hazirla()
-        Islemler.Uygulama = Obredex.Enums.Uygulama.Netsis
+        Global.GarriNia.My.MySettings.Default("Uygulama") = "Netsis"
+        Program.Baslat()
         Dim Frm = Goster(New FrmSiparisTedList)
         Assert.Equal({"N001"}, Kodlar(Frm))
         Assert.Equal("Netsis Tedarikçi A.Ş.", Frm.GridView1.GetRowCellValue(0, "CARUNVAN"))

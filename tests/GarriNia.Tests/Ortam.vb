@@ -17,6 +17,7 @@ Public Module Ortam
         If Ek <> "" Then Calistir("USE ETA_OBREDEX_2023" & vbLf & "GO" & vbLf & Ek)
         Environment.CurrentDirectory = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, "garrinia-tests")).FullName
         Global.GarriNia.My.MySettings.Default("Baglan") = Baglanti
+        Global.GarriNia.My.MySettings.Default("Uygulama") = "Eta"
         Program.Baslat()
         For Each Klasor In {Islemler.LayoutPath, Islemler.Path.DizaynPath, Islemler.Path.KaliteSertifikaPath}
             If IO.Directory.Exists(Klasor) Then IO.Directory.Delete(Klasor, True)
