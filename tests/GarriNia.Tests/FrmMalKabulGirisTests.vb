@@ -227,7 +227,7 @@ Public Class FrmMalKabulGirisTests
     Public Sub ExportFollowsTheOpenTab()
         Dim Frm = Ac("T001")
         Frm.XtraTabControl1.SelectedTabPage = Frm.pageBekleyen
-        Frm.btnDisaVer.PerformClick()
+        Frm.btnBarDisaVer.PerformClick()
         Assert.Equal("Dışa Ver - Bekleyen Sipariş Listesi", AcikForm(Of ObredexForms.FrmExport).Text)
         Frm.XtraTabControl1.SelectedTabPage = Frm.pageTeslimAlinan
         Frm.btnBarDisaVer.PerformClick()

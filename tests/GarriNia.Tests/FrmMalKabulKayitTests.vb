@@ -23,7 +23,7 @@ Public Class FrmMalKabulKayitTests
     End Sub
 
     Private Function Kaydet(Frm As FrmMalKabul, ParamArray Cevaplar As DialogResult()) As List(Of String)
-        Return Cevapla(AddressOf Frm.SimpleButton3.PerformClick, Cevaplar)
+        Return Cevapla(AddressOf Frm.btnBarKaydet.PerformClick, Cevaplar)
     End Function
 
     Private Function Sayi(Tablo As String, Optional Kosul As String = "1=1") As Integer

@@ -16,6 +16,20 @@ Public Class FrmSiparisTedListTests
     End Sub
 
     <Fact>
+    Public Sub StartReadsTheUserFromTheMasterDatabase()
+        Hazirla()
+        Try
+            Global.GarriNia.My.MySettings.Default("KulKod") = "DEPO1"
+            Program.Baslat()
+            Assert.Equal({"Depo Sorumlusu", "2", "ETA_OBREDEX_2023"}, {Islemler.KulAdi, Islemler.KulSevNo.ToString, Islemler.SirketName})
+            Global.GarriNia.My.MySettings.Default("KulKod") = "YOK"
+            Assert.Equal("Kullanıcı bulunamadı: YOK", Assert.Throws(Of InvalidOperationException)(AddressOf Program.Baslat).Message)
+        Finally
+            Global.GarriNia.My.MySettings.Default("KulKod") = "ADMIN"
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SearchNarrowsWithWildcardAndButtonClears()
         Hazirla()
         Dim Frm = Goster(New FrmSiparisTedList)

@@ -63,7 +63,7 @@ Public Class YazdirmaTests
     Public Sub LabelFormOpensWithACopyOfTheReceivedRowsCountedUp()
         Hazirla()
         Dim Bos = Goster(New FrmMalKabul("T001"))
-        Assert.Equal({"Lütfen Sipariş Teslim Alma İşlemi Yapınız ..."}, Cevapla(AddressOf Bos.SimpleButton2.PerformClick))
+        Assert.Equal({"Lütfen Sipariş Teslim Alma İşlemi Yapınız ..."}, Cevapla(AddressOf Bos.btnBarEtiket.PerformClick))
         Dim Frm = Kabul()
         Frm.btnBarEtiket.PerformClick()
         Dim Etiket = AcikForm(Of FrmEtiket)()
@@ -76,7 +76,7 @@ Public Class YazdirmaTests
     <Fact>
     Public Sub LabelPrintChecksPrinterDesignAndCounts()
         Dim Frm = Kabul()
-        Frm.SimpleButton2.PerformClick()
+        Frm.btnBarEtiket.PerformClick()
         Dim Etiket = AcikForm(Of FrmEtiket)()
         Etiket.PrinterComboBox.EditValue = Nothing
         Assert.Equal({"Lütfen geçerli bir yazıcı seçiniz."}, Cevapla(AddressOf Etiket.SimpleButton1.PerformClick))
@@ -92,7 +92,7 @@ Public Class YazdirmaTests
     <Fact>
     Public Sub LabelsAreDesignedThenPrintedOnePerCount()
         Dim Frm = Kabul()
-        Frm.SimpleButton2.PerformClick()
+        Frm.btnBarEtiket.PerformClick()
         Dim Etiket = AcikForm(Of FrmEtiket)()
         Assert.Empty(Tasarla(AddressOf Etiket.SimpleButton2.PerformClick, "SIPHARSTKKOD", "SIPHARTAKIPNO"))
         Dim Dosya = IO.Path.Combine(Islemler.Path.DizaynPath, "OnKabulEtiket.repx")
@@ -110,7 +110,7 @@ Public Class YazdirmaTests
     Public Sub SavedWaybillIsPrintedWithTheChosenDesign()
         Dim Frm = Kabul()
         Frm.txtIrsaliye.Text = "IRS-9"
-        Cevapla(AddressOf Frm.SimpleButton3.PerformClick)
+        Cevapla(AddressOf Frm.btnBarKaydet.PerformClick)
         Assert.True(Frm.btnBarYazdir.Enabled)
         Frm.btnBarYazdir.PerformClick()
         Dim Liste = AcikForm(Of ObredexForms.FrmListDizaynTip)()
