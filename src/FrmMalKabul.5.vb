@@ -85,7 +85,7 @@ Partial Public Class FrmMalKabul
             If ParamList.Irsaliye.GFisOzelKodZorunlu1 = 1 Then
                 If txtOzKod1.Text.Trim = "" Then
                     Msg.Hata("Lütfen Özel Kod 1 Giriniz ...")
-                    XtraTabControl1.SelectedTabPage = tabIrsaliyeBilgi
+                    XtraTabControl2.SelectedTabPage = tabIrsaliyeBilgi
                     txtOzKod1.Focus()
                     Exit Sub
                 End If
@@ -93,7 +93,7 @@ Partial Public Class FrmMalKabul
             If ParamList.Irsaliye.GFisOzelKodZorunlu2 = 1 Then
                 If txtOzKod2.Text.Trim = "" Then
                     Msg.Hata("Lütfen Özel Kod 2 Giriniz ...")
-                    XtraTabControl1.SelectedTabPage = tabIrsaliyeBilgi
+                    XtraTabControl2.SelectedTabPage = tabIrsaliyeBilgi
                     txtOzKod2.Focus()
                     Exit Sub
                 End If
@@ -101,7 +101,7 @@ Partial Public Class FrmMalKabul
             If ParamList.Irsaliye.GFisOzelKodZorunlu3 = 1 Then
                 If txtOzKod3.Text.Trim = "" Then
                     Msg.Hata("Lütfen Özel Kod 3 Giriniz ...")
-                    XtraTabControl1.SelectedTabPage = tabIrsaliyeBilgi
+                    XtraTabControl2.SelectedTabPage = tabIrsaliyeBilgi
                     txtOzKod3.Focus()
                     Exit Sub
                 End If

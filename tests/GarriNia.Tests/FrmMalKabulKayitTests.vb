@@ -103,7 +103,9 @@ Public Class FrmMalKabulKayitTests
         Frm.txtTarih.EditValue = Date.Today
         Assert.Equal({"Lütfen İrsaliye Numarası Giriniz ..."}, Kaydet(Frm))
         Frm.txtIrsaliye.Text = "IRS-4"
+        Frm.XtraTabControl2.SelectedTabPage = Frm.XtraTabPage3
         Assert.Equal({"Lütfen Özel Kod 2 Giriniz ..."}, Kaydet(Frm))
+        Assert.Same(Frm.tabIrsaliyeBilgi, Frm.XtraTabControl2.SelectedTabPage)
         Frm.txtOzKod2.Text = "B1"
         Frm.txtTeslimAlan.EditValue = Nothing
         Assert.Equal({Frm.Msg.AskSave}, Kaydet(Frm, DialogResult.Cancel))
