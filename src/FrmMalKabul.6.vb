@@ -295,10 +295,10 @@ Partial Public Class FrmMalKabul
                 Exit Sub
             End If
             Dim Frm As New FrmEtiket
-            ' The label form gets its own copy of the received rows, so edits there do not change
-            ' this grid. TryCast yields Nothing when the source is not a DataTable, and the
-            ' resulting error is swallowed.
-            Frm.GridControl2.DataSource = TryCast(GridControl2.DataSource, DataTable).Copy()
+            ' The label form gets its own copy of the received rows still in the list (removed rows
+            ' are left out), so edits there do not change this grid. TryCast yields Nothing when
+            ' the source is not a DataTable, and the resulting error is swallowed.
+            Frm.GridControl2.DataSource = New DataView(TryCast(GridControl2.DataSource, DataTable)).ToTable()
             Frm.Show()
         Catch ex As Exception
         End Try

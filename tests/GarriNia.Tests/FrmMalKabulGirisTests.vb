@@ -216,7 +216,7 @@ Public Class FrmMalKabulGirisTests
         Assert.Equal({"Seçili kalemde Parti No yok ..."}, Cevapla(Sub() Tetikle(Frm.GridControl2, "DoubleClick", EventArgs.Empty)))
 
         View.FocusedRowHandle = 1
-        Dim Kaldir = Sub() Frm.btnKaldir.GetType.GetMethod("RaiseButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Frm.btnKaldir, {View, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(Frm.btnKaldir.Buttons(0))})
+        Dim Kaldir = Sub() Ortam.Kaldir(Frm)
         Assert.Single(Cevapla(Kaldir, DialogResult.Cancel))
         Assert.Equal(3, View.DataRowCount)
         Cevapla(Kaldir, DialogResult.OK)

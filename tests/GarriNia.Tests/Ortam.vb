@@ -100,6 +100,11 @@ Public Module Ortam
         Frm.GridViewBekleyenSiparis.FocusedRowHandle = Satir(Frm, TakipNo)
         Tetikle(Frm.GridControl1, "DoubleClick", EventArgs.Empty)
     End Sub
+
+    ''' <summary>Clicks the remove button of the focused received row.</summary>
+    Sub Kaldir(Frm As FrmMalKabul)
+        Frm.btnKaldir.GetType.GetMethod("RaiseButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Frm.btnKaldir, {Frm.GridViewTeslimAlinan, New DevExpress.XtraEditors.Controls.ButtonPressedEventArgs(Frm.btnKaldir.Buttons(0))})
+    End Sub
 End Module
 
 ''' <summary>A test class whose forms are closed after each test.</summary>

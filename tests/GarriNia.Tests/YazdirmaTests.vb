@@ -92,16 +92,23 @@ Public Class YazdirmaTests
     <Fact>
     Public Sub LabelsAreDesignedThenPrintedOnePerCount()
         Dim Frm = Kabul()
-        Frm.btnBarEtiket.PerformClick()
+        Sec(Frm, "TK-002")
+        Frm.txtmiktar.EditValue = 0.4D
+        Frm.SimpleButton4.PerformClick()
+        Frm.SimpleButton7.PerformClick()
+        Frm.GridViewTeslimAlinan.FocusedRowHandle = 0
+        Cevapla(Sub() Kaldir(Frm), DialogResult.OK)
+        Assert.Empty(Cevapla(AddressOf Frm.btnBarEtiket.PerformClick))
         Dim Etiket = AcikForm(Of FrmEtiket)()
+        Assert.Equal({100, 1}, CType(Etiket.GridControl2.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ETIKETMIKTAR"))))
         Assert.Empty(Tasarla(AddressOf Etiket.SimpleButton2.PerformClick, "SIPHARSTKKOD", "SIPHARTAKIPNO"))
         Dim Dosya = IO.Path.Combine(Islemler.Path.DizaynPath, "OnKabulEtiket.repx")
         Assert.True(IO.File.Exists(Dosya))
         Assert.Equal({"SIPHARTAKIPNO", "SIPHARSTKKOD"}, Tasarla(AddressOf Etiket.SimpleButton2.PerformClick, "SIPHARSTKKOD", "SIPHARTAKIPNO"))
 
-        Etiket.GridView2.SetRowCellValue(1, "ETIKETMIKTAR", 2)
+        Etiket.GridView2.SetRowCellValue(0, "ETIKETMIKTAR", 2)
         Dim Metin = Pdf(AddressOf Etiket.SimpleButton1.PerformClick)
-        Assert.Equal(3, Text.RegularExpressions.Regex.Matches(Metin, "S-BOYA").Count)
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(Metin, "S-BOYA").Count)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Metin, "S-SAC").Count)
         Assert.Contains("TK-002", Metin)
     End Sub
