@@ -384,11 +384,13 @@ Namespace XtraEditors
         End Sub
     End Class
 
+    ''' <summary>A label that sizes itself to its text (DevExpress's default auto-size mode grows it horizontally).</summary>
     Public Class LabelControl
         Inherits Label
         Public ReadOnly Property Appearance As New AppearanceObject
 
         Public Sub New()
+            AutoSize = True
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
 
@@ -696,7 +698,9 @@ Namespace XtraEditors
             Shown.AddRange(Properties.Buttons)
             For Each b In Shown
                 Dim eb = b
-                Dim btn As New Button With {.Dock = DockStyle.Right, .Width = 24, .Text = b.GlyphText(), .TabStop = False, .FlatStyle = FlatStyle.Flat}
+                ' The glyph keeps the default font: in the editor's font (9.75 pt after the receipt screen's design pass) it
+                ' no longer fits a 22 px button and Mono draws no text at all, which leaves a blank button.
+                Dim btn As New Button With {.Dock = DockStyle.Right, .Width = 24, .Text = b.GlyphText(), .Font = DefaultFont, .TabStop = False, .FlatStyle = FlatStyle.Flat}
                 btn.FlatAppearance.BorderSize = 0
                 AddHandler btn.Click, Sub() PerformClick(eb)
                 Controls.Add(btn)
