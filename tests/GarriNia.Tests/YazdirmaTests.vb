@@ -8,14 +8,18 @@ Public Class YazdirmaTests
         Dim Frm As New FrmMalKabul("T001")
         Frm.Yeni(True)
         Goster(Frm)
-        For Each Kalem In {("TK-002", 2.3D), ("TK-001", 100D)}
-            Sec(Frm, Kalem.Item1)
-            Frm.txtmiktar.EditValue = Kalem.Item2
-            Frm.SimpleButton4.PerformClick()
-            Frm.SimpleButton7.PerformClick()
-        Next
+        Al(Frm, "TK-002", 2.3D)
+        Al(Frm, "TK-001", 100D)
         Return Frm
     End Function
+
+    ''' <summary>Receives that quantity of the pending line (Kabul) and adds it to the received list.</summary>
+    Private Sub Al(Frm As FrmMalKabul, TakipNo As String, Miktar As Decimal)
+        Sec(Frm, TakipNo)
+        Frm.txtmiktar.EditValue = Miktar
+        Frm.SimpleButton4.PerformClick()
+        Frm.SimpleButton7.PerformClick()
+    End Sub
 
     ''' <summary>Answers the report designer: ticks those fields and saves.</summary>
     Private Function Tasarla(Eylem As Action, ParamArray Alanlar As String()) As List(Of String)
@@ -92,10 +96,7 @@ Public Class YazdirmaTests
     <Fact>
     Public Sub LabelsAreDesignedThenPrintedOnePerCount()
         Dim Frm = Kabul()
-        Sec(Frm, "TK-002")
-        Frm.txtmiktar.EditValue = 0.4D
-        Frm.SimpleButton4.PerformClick()
-        Frm.SimpleButton7.PerformClick()
+        Al(Frm, "TK-002", 0.4D)
         Frm.GridViewTeslimAlinan.FocusedRowHandle = 0
         Cevapla(Sub() Kaldir(Frm), DialogResult.OK)
         Assert.Empty(Cevapla(AddressOf Frm.btnBarEtiket.PerformClick))
