@@ -123,6 +123,9 @@ Partial Public Class FrmMalKabul
             mCom.Connection = Baglan
             Dim tran = Baglan.BeginTransaction
             mCom.Transaction = tran
+            ' The reference numbers held before this save; a rolled-back save puts them back, so a
+            ' retry does not pass numbers of documents that were never committed.
+            Dim mEskiRefNolar As String() = {txtRefNo.Text, txtStkRefNo.Text, txtSipRefNo.Text}
             Try
 
                 Dim mIrsaliye As New ModelIrsaliyeGrup.IRSFIS
@@ -900,6 +903,9 @@ Partial Public Class FrmMalKabul
                     tran.Rollback()
                 Catch
                 End Try
+                txtRefNo.Text = mEskiRefNolar(0)
+                txtStkRefNo.Text = mEskiRefNolar(1)
+                txtSipRefNo.Text = mEskiRefNolar(2)
 
                 If Baglan.State = ConnectionState.Open Then
                     Baglan.Close()

@@ -82,6 +82,10 @@ Public Class FrmMalKabulKayitTests
         Dim Frm = Ac("T002")
         Ekle(Frm, "TK-003", 100D)
         Frm.txtIrsaliye.Text = "IRS-3"
+        Calistir("DELETE FROM TURTFISTIP")
+        Assert.Equal({Frm.Msg.AskSave, "Üretim fiş tipi bulunamadı: 11"}, Kaydet(Frm))
+        Assert.Equal({"", "", ""}, {Frm.txtRefNo.Text, Frm.txtStkRefNo.Text, Frm.txtSipRefNo.Text})
+        Calistir("INSERT INTO TURTFISTIP (URTFTNO,URTFTACIKLAMA) VALUES (11,'İş Emri Kapama')")
         Kaydet(Frm)
         Dim Kapama = Tablo("SELECT * FROM TURTISFIS JOIN TURTISHAR ON URTISHARFISID=URTISID WHERE URTISTIPNO=11").Rows(0)
         Assert.Equal({"IRS-3", "100", "TK-003", "URT-01", "REC-KOLI"}, {Kapama("URTISNO2"), CDec(Kapama("URTISHARMIKTAR")).ToString("0"), Kapama("URTISHAROPRTAKIPNO"), Kapama("URTISHARDEPOKOD"), Kapama("URTISHARRECKOD")})
