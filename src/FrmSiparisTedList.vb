@@ -135,10 +135,14 @@ AND SIPFISTIP.SIPFTTESLIMKARSILA=1"
     Try
       ' With no focused supplier row, ToString throws and the error is shown.
       Dim frm As New FrmMalKabul(GridView1.GetFocusedRowCellValue("CARKOD").ToString.Trim)
+      ' Without an approved waybill type the receipt screen closes itself while it is built.
+      If frm.IsDisposed Then Exit Sub
       frm.Yeni(True)
       frm.Show()
-      ' Show does not wait, so this refresh runs before the receipt is entered.
+      ' Show does not wait, so this refresh runs before the receipt is entered; the list is
+      ' refreshed again when the receipt screen closes.
       Liste()
+      AddHandler frm.FormClosed, Sub() Liste()
 
     Catch ex As Exception
       Msg.Hata(ex)

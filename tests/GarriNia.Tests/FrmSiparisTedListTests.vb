@@ -86,5 +86,8 @@ Public Class FrmSiparisTedListTests
         Dim Kabul = AcikForm(Of FrmMalKabul)()
         Assert.Equal("T002", Kabul.txtCarKod.Text)
         Assert.Equal(1, Kabul.GridViewBekleyenSiparis.DataRowCount)
+
+        Calistir("UPDATE IRSFISTIP SET IRSFTONAY=0")
+        Assert.Equal({"İrsaliye Fiş Tipi Bulunamadı ..."}, Cevapla(Sub() Tetikle(Frm.GridControl1, "DoubleClick", EventArgs.Empty)))
     End Sub
 End Class
