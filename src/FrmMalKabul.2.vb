@@ -37,13 +37,12 @@ Partial Public Class FrmMalKabul
             txtMiktar2.Visible = gorunsun
             LabelControl5.Visible = gorunsun
             txtBirim2.Visible = gorunsun
-            LabelControl6.Visible = gorunsun
-            txtGelenMiktar.Visible = gorunsun
             LabelControl30.Visible = gorunsun
             txtGelenMiktar2.Visible = gorunsun
 
-            ' With a second unit, the four rows share the height equally. Without it, rows 2 and 3
-            ' collapse to zero and the top two split the space.
+            ' With a second unit, the four rows share the height equally. Without it, row 2
+            ' collapses to zero and rows 0, 1 and 3 split the space: the first unit's incoming
+            ' quantity in row 3 stays in view, as it is read for the accepted quantity.
             If gorunsun Then
                 For i As Integer = 0 To 3
                     tblGirisUst.RowStyles(i).SizeType = SizeType.Percent
@@ -56,8 +55,8 @@ Partial Public Class FrmMalKabul
                 tblGirisUst.RowStyles(1).Height = 50.0F
                 tblGirisUst.RowStyles(2).SizeType = SizeType.Absolute
                 tblGirisUst.RowStyles(2).Height = 0.0F
-                tblGirisUst.RowStyles(3).SizeType = SizeType.Absolute
-                tblGirisUst.RowStyles(3).Height = 0.0F
+                tblGirisUst.RowStyles(3).SizeType = SizeType.Percent
+                tblGirisUst.RowStyles(3).Height = 50.0F
             End If
         Finally
             tblGirisUst.ResumeLayout(True)

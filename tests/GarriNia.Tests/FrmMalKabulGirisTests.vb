@@ -26,6 +26,8 @@ Public Class FrmMalKabulGirisTests
         Assert.Equal({1000D, 40D, 1000D, 40D}, {CDec(Frm.txtKalMiktar.EditValue), CDec(Frm.txtKalMiktar2.EditValue), CDec(Frm.txtmiktar.EditValue), CDec(Frm.txtMiktar2.EditValue)})
         Assert.Equal({1250D, 2500D, 2D}, {CDec(Frm.txtEnNormal.EditValue), CDec(Frm.txtBoyNormal.EditValue), CDec(Frm.txtKalinlikNormal.EditValue)})
         Assert.False(Frm.chkIsEmri.Checked)
+        Sec(Frm, "TK-002")
+        Assert.Equal({True, False}, {Frm.txtGelenMiktar.Visible, Frm.txtGelenMiktar2.Visible})
 
         Dim Frm2 = Goster(New FrmMalKabul("T002"))
         Sec(Frm2, "TK-003")
