@@ -116,6 +116,7 @@ Public Class FrmEtiket
             xrptv2024.DisplayName = DizaynName
             xrptv2024.ShowDesigner()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -387,6 +387,7 @@ Partial Public Class FrmMalKabul
             End If
             userDocumentSertifika.Getir(sertifikaDosyaYolu, dizinOlustur)
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -311,7 +311,8 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
 
             End If
         Catch ex As Exception
-
+            If Baglan.State = 1 Then Baglan.Close()
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -168,6 +168,7 @@ Partial Public Class FrmMalKabul
             End If
 
         Catch Ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(Ex)
         End Try
     End Sub

@@ -51,6 +51,7 @@ Partial Public Class FrmMalKabul
             Baglan.Open()
             Dim mCom As New SqlClient.SqlCommand With {.Connection = Baglan}
             If txtIrsaliye.Text.Trim = "" Then
+                Baglan.Close()
                 XtraTabControl2.SelectedTabPage = tabIrsaliyeBilgi
                 txtIrsaliye.Focus()
                 Msg.Mesaj("Lütfen İrsaliye Numarası Giriniz ...", True)
@@ -68,6 +69,7 @@ Partial Public Class FrmMalKabul
                     mRd.Close()
                     Dim mCevap As DialogResult = Msg.Sor("Dikkat İrsaliye No Daha Önce Tanımlanmış." & vbCrLf & "Yinede Kayıt İşlemine Devam Etmek İstediğinizden Emin misiniz ...", True)
                     If mCevap = DialogResult.OK Then
+                        Baglan.Close()
                     Else
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         XtraTabControl2.SelectedTabPage = tabIrsaliyeBilgi

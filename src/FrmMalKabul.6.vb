@@ -68,6 +68,7 @@ Partial Public Class FrmMalKabul
                 txtPostaKodu.Text = ""
                 rdr.Close()
             End If
+            Baglan.Close()
         Catch ex As Exception
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)

@@ -150,7 +150,7 @@ Partial Class FrmMalKabul
         LayoutControlItem30.Location = New Point(0, 253)
         LayoutControlItem30.Name = "LayoutControlItem30"
         LayoutControlItem30.Size = New Size(581, 26)
-        LayoutControlItem30.Text = "İrsaliye No"
+        LayoutControlItem30.Text = "Referans No"
         LayoutControlItem30.TextSize = New Size(77, 13)
         ' 
         ' LayoutControlItem31

@@ -281,9 +281,9 @@ Partial Public Class FrmMalKabul
                 body = "<path d='M5 12h14M13 6l6 6-6 6'/>"
             Case "alert"
                 ' The triangle's own fill attribute overrides the root's fill='none'. The
-                ' exclamation mark is stroked white so it stays visible on a triangle filled with
-                ' the caller's colour.
-                body = "<path fill='" & fill & "' d='M12 3l10 18H2z'/><path stroke='white' d='M12 9v5M12 17h.01'/>"
+                ' exclamation mark is stroked black on a light triangle and white on a dark one, so
+                ' it stays visible on a triangle filled with the caller's colour.
+                body = "<path fill='" & fill & "' d='M12 3l10 18H2z'/><path stroke='" & If(color.GetBrightness() > 0.5F, "black", "white") & "' d='M12 9v5M12 17h.01'/>"
             Case Else
                 ' An unknown kind does not fail. It falls back to a plain horizontal bar, so a
                 ' misspelt kind shows up as a dash instead of raising an error.

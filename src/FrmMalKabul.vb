@@ -187,6 +187,7 @@ WHERE BASMODUL=2 AND BASKONU=41 ORDER BY BASITEMNO"
             ' With no approved delivery-note type the form closes. The lookups filled above are
             ' then never shown.
             If DtFisTip.Rows.Count = 0 Then
+                Baglan.Close()
                 Msg.Mesaj("İrsaliye Fiş Tipi Bulunamadı ...", True)
                 Me.Close()
                 Exit Sub
@@ -204,8 +205,8 @@ WHERE BASMODUL=2 AND BASKONU=41 ORDER BY BASITEMNO"
                 txtCarYetkili.Text = dr.Item("CARYETKILI").ToString.Trim
                 txtVerDaire.Text = dr.Item("CARVERDAIRE").ToString.Trim
                 txtVerNo.Text = dr.Item("CARVERHESNO").ToString.Trim
-                ' A null or non-numeric address number throws here. The outer catch then skips the
-                ' rest of the load.
+                ' A null or non-numeric address number throws here. The outer catch then closes the
+                ' connection and skips the rest of the load.
                 CarAdresNo = CInt(dr.Item("CARIRSADRNO").ToString)
                 dr.Close()
                 cm.CommandText = "SELECT TOP 1 * FROM ADRESLER WHERE ADRKOD1=@CarKod AND ADRTIP='" & CarAdresNo & "'
@@ -245,6 +246,7 @@ AND ADRMODUL=2"
             End If
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub

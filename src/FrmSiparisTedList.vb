@@ -161,6 +161,7 @@ AND SIPFISTIP.SIPFTTESLIMKARSILA=1"
       Dim frm As New ObredexForms.FrmExport(GridView1, Name)
       frm.Show()
     Catch ex As Exception
+      Msg.Hata(ex)
     End Try
   End Sub
 
