@@ -874,10 +874,10 @@ Partial Class FrmMalKabul
         Me.txtQrKod.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI Semibold", 15.0!, System.Drawing.FontStyle.Bold)
         Me.txtQrKod.Properties.Appearance.Options.UseBackColor = True
         Me.txtQrKod.Properties.Appearance.Options.UseFont = True
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
+        InitializeQuantitiesAndVisualCheck()
+        InitializeDimensionsCertificateAndStatus()
+        InitializeStockAndReceivedList()
+        InitializeSupplierAndWaybill()
+        InitializeWaybillLayoutAndForm()
     End Sub
 End Class

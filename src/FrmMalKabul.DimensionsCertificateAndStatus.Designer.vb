@@ -5,7 +5,7 @@ Partial Class FrmMalKabul
     'Uygulamayı Windows Form Tasarımcısı kullanarak değiştirebilirsiniz.  
     'Kod tabanı düzenleyicisini kullanarak değiştirmeyin.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeDimensionsCertificateAndStatus()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmMalKabul))
         chkAmbalajDurumu.Properties.Appearance.Options.UseBackColor = True
         chkAmbalajDurumu.Properties.Appearance.Options.UseFont = True

@@ -8,7 +8,7 @@ Partial Class FrmMalKabul
     Inherits DevExpress.XtraEditors.XtraForm
 
     <DebuggerStepThrough()>
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeSupplierAndWaybill()
         Dim resources As ComponentResourceManager = New ComponentResourceManager(GetType(FrmMalKabul))
         Dim EditorButtonImageOptions5 As EditorButtonImageOptions = New EditorButtonImageOptions()
         Dim SerializableAppearanceObject17 As SerializableAppearanceObject = New SerializableAppearanceObject()

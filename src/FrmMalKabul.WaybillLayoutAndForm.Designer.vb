@@ -5,7 +5,7 @@ Partial Class FrmMalKabul
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeWaybillLayoutAndForm()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmMalKabul))
         ' 
         ' EmptySpaceItem5
