@@ -103,18 +103,18 @@ Public Class FrmEtiket
         Try
             DevExpress.Utils.DeserializationSettings.RegisterTrustedClass(GetType(DataTable))
             If GridView2.DataRowCount = 0 Then Exit Sub
-            Dim xrptv2024 = New XtraReport1
-            xrptv2024.DataSource = Nothing
+            Dim xrpt = New XtraReport1
+            xrpt.DataSource = Nothing
 
             If My.Computer.FileSystem.FileExists(Path.Combine(Islemler.Path.DizaynPath, DizaynName)) Then
-                xrptv2024.LoadLayout(Path.Combine(Islemler.Path.DizaynPath, DizaynName))
+                xrpt.LoadLayout(Path.Combine(Islemler.Path.DizaynPath, DizaynName))
             Else
-                xrptv2024.CreateDocument()
+                xrpt.CreateDocument()
             End If
 
-            xrptv2024.DataSource = TryCast(GridControl2.DataSource, DataTable)
-            xrptv2024.DisplayName = DizaynName
-            xrptv2024.ShowDesigner()
+            xrpt.DataSource = TryCast(GridControl2.DataSource, DataTable)
+            xrpt.DisplayName = DizaynName
+            xrpt.ShowDesigner()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

@@ -22,12 +22,12 @@ Partial Public Class FrmMalKabul
             ' Work-order receipts carry no batch number. Otherwise, when the entered batch is
             ' empty and GDepoPartiKoduTakipNoOlsun is nonzero, the tracking number is used as the
             ' batch.
-            Dim __partino As String = If(chkIsEmri.Checked, "", PartiNoDegeri(txtpartino.Text))
-            If Not chkIsEmri.Checked AndAlso __partino = "" AndAlso ObredexCommon.Obredex.Params.ParamList.Depo.GDepoPartiKoduTakipNoOlsun <> 0 Then __partino = PartiNoDegeri(txtTakipNo.Text)
+            Dim _partino As String = If(chkIsEmri.Checked, "", PartiNoDegeri(txtpartino.Text))
+            If Not chkIsEmri.Checked AndAlso _partino = "" AndAlso ObredexCommon.Obredex.Params.ParamList.Depo.GDepoPartiKoduTakipNoOlsun <> 0 Then _partino = PartiNoDegeri(txtTakipNo.Text)
 
             ' A certificate needs a batch number, except on work-order receipts, which have no
             ' batch.
-            If Not chkIsEmri.Checked AndAlso SertifikaVarMi() AndAlso __partino = "" Then
+            If Not chkIsEmri.Checked AndAlso SertifikaVarMi() AndAlso _partino = "" Then
                 Msg.Mesaj("Sertifika için Parti No giriniz ...", True)
                 txtpartino.Focus()
                 Exit Sub
@@ -42,8 +42,8 @@ Partial Public Class FrmMalKabul
             End If
 
             Dim rdr As System.Data.SqlClient.SqlDataReader = Nothing
-            Dim __carikod, __depokod, __aciklama, _grupkodlari As String
-            __carikod = "" : __depokod = "" : __aciklama = "" : _grupkodlari = ""
+            Dim _cariunvan, _depokod, _aciklama, _grupkodlari As String
+            _cariunvan = "" : _depokod = "" : _aciklama = "" : _grupkodlari = ""
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
@@ -58,8 +58,8 @@ Partial Public Class FrmMalKabul
             Cmd.CommandText = "select top 1 SIPFISCARUNVAN,SIPHARDEPOKOD from SIPFIS,SIPHAR WHERE SIPFISREFNO=SIPHARREFNO AND SIPHARTAKIPNO=@TakipNo"
             rdr = Cmd.ExecuteReader
             If rdr.Read Then
-                __carikod = rdr.Item("SIPFISCARUNVAN").ToString.Trim
-                __depokod = rdr.Item("SIPHARDEPOKOD").ToString.Trim
+                _cariunvan = rdr.Item("SIPFISCARUNVAN").ToString.Trim
+                _depokod = rdr.Item("SIPHARDEPOKOD").ToString.Trim
                 rdr.Close()
             Else
                 rdr.Close()
@@ -78,16 +78,16 @@ Partial Public Class FrmMalKabul
             ' order's own warehouse. Rejects always go to the reject warehouse.
             If chkIsEmri.Checked Then
                 If StatusEdit.Text = "Kabul" Then
-                    txtDepo.Text = __depokod
+                    txtDepo.Text = _depokod
                 ElseIf StatusEdit.Text = "Ret" Then
                     txtDepo.Text = ObredexCommon.Obredex.Params.ParamList.Depo.KKaliteRedDepoKodu
                 ElseIf StatusEdit.Text = "Şartlı Kabul" Then
-                    txtDepo.Text = __depokod
+                    txtDepo.Text = _depokod
                 End If
                 Cmd.CommandText = "SELECT TOP 1 SIPHARACIKLAMA1 FROM SIPHAR " & Chr(13) & Chr(10) &
                 "WHERE SIPHARTAKIPNO=@TakipNo AND SIPHARGCFLAG='" & 1 & "' AND SIPHARAKFLAG='" & 1 & "'"
-                __aciklama = CStr(Cmd.ExecuteScalar())
-                __aciklama += "-" & StatusEdit.Text
+                _aciklama = CStr(Cmd.ExecuteScalar())
+                _aciklama += "-" & StatusEdit.Text
             ElseIf _grupkodlari <> "" Then
                 Dim _grupParametreleri As New System.Collections.Generic.List(Of String)
                 ' STKKALKONTKOD holds a comma list whose entries may be quoted. For example,
@@ -115,11 +115,11 @@ Partial Public Class FrmMalKabul
                 End If
             Else
                 If StatusEdit.Text = "Kabul" Then
-                    txtDepo.Text = __depokod
+                    txtDepo.Text = _depokod
                 ElseIf StatusEdit.Text = "Ret" Then
                     txtDepo.Text = ObredexCommon.Obredex.Params.ParamList.Depo.KKaliteRedDepoKodu
                 ElseIf StatusEdit.Text = "Şartlı Kabul" Then
-                    txtDepo.Text = __depokod
+                    txtDepo.Text = _depokod
                 End If
             End If
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
@@ -144,9 +144,9 @@ Partial Public Class FrmMalKabul
 
             ' This is set before saving so certificate entry can reuse the batch. It is cleared
             ' when no certificate applies.
-            AktifSertifikaPartiNo = If(_sertifikaVar, __partino, "")
+            AktifSertifikaPartiNo = If(_sertifikaVar, _partino, "")
             ' Per-unit kilograms are sent only for plate receipts, otherwise 0.
-            Teslim(__carikod, txtTakipNo.Text.ToString, __partino, txtStkKod.Text.ToString, txtStkCinsi.Text.ToString, txtStkBirim.Text.ToString, txtBirim2.Text.ToString, KabulMiktariDegeri(), CDec(txtMiktar2.EditValue), txtaciklama.Text.ToString, StatusEdit.Text.ToString, GorselKontrolMetni(), txtBarKod.Text.Trim, txtDepo.Text.Trim, txtRafKodu.Text.Trim, txtSonrakiDepo.Text.Trim, txtmuhasebekodu.Text.Trim, _sertifikaNo, chkIsEmri.Checked, __aciklama, If(_plakaKabul, GelenBirimKg, 0D))
+            Teslim(_cariunvan, txtTakipNo.Text.ToString, _partino, txtStkKod.Text.ToString, txtStkCinsi.Text.ToString, txtStkBirim.Text.ToString, txtBirim2.Text.ToString, KabulMiktariDegeri(), CDec(txtMiktar2.EditValue), txtaciklama.Text.ToString, StatusEdit.Text.ToString, GorselKontrolMetni(), txtBarKod.Text.Trim, txtDepo.Text.Trim, txtRafKodu.Text.Trim, txtSonrakiDepo.Text.Trim, txtmuhasebekodu.Text.Trim, _sertifikaNo, chkIsEmri.Checked, _aciklama, If(_plakaKabul, GelenBirimKg, 0D))
 
             If _plakaKabul Then
                 PlakaOturumuKabulSonrasiGuncelle(_plakaKabulMiktari)

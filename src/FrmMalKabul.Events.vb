@@ -146,7 +146,7 @@ Partial Public Class FrmMalKabul
         End Try
     End Sub
 
-    Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles PrintButton.Click
+    Private Sub PrintButton_Click(sender As Object, e As EventArgs) Handles PrintButton.Click
         Try
             Dim Frm As New FrmListDizaynTip(Tfon.Enums.Design.Moduller.MalKabulIrsaliyesi, txtRefNo.Text.Trim(), "", "")
             Frm.Show()
@@ -154,7 +154,7 @@ Partial Public Class FrmMalKabul
         End Try
     End Sub
 
-    Private Sub GridView2_RowStyle(sender As Object, e As RowStyleEventArgs) Handles GridViewTeslimAlinan.RowStyle
+    Private Sub GridViewTeslimAlinan_RowStyle(sender As Object, e As RowStyleEventArgs) Handles GridViewTeslimAlinan.RowStyle
         Try
             ' Negative row handles are not data rows and carry no depot code.
             If e.RowHandle < 0 Then Exit Sub
@@ -289,7 +289,7 @@ Partial Public Class FrmMalKabul
         End Try
     End Sub
 
-    Private Sub SimpleButton2_Click_1(sender As Object, e As EventArgs) Handles SimpleButton2.Click
+    Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
         Try
             If GridViewTeslimAlinan.DataRowCount = 0 Then
                 Msg.Hata("Lütfen Sipariş Teslim Alma İşlemi Yapınız ...")
@@ -305,7 +305,7 @@ Partial Public Class FrmMalKabul
         End Try
     End Sub
 
-    Private Sub GridView1_RowStyle(sender As Object, e As RowCellStyleEventArgs) Handles GridViewBekleyenSiparis.RowCellStyle
+    Private Sub GridViewBekleyenSiparis_RowCellStyle(sender As Object, e As RowCellStyleEventArgs) Handles GridViewBekleyenSiparis.RowCellStyle
         Try
             If e.RowHandle < 0 Then Exit Sub
             If e.Column.FieldName = "SIPHARKALMIKTAR" Then
@@ -345,7 +345,7 @@ Partial Public Class FrmMalKabul
     ''' Bar items call the form button handlers so both paths share the same checks.
     ''' </summary>
     Private Sub btnBarEtiket_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBarEtiket.ItemClick
-        SimpleButton2_Click_1(SimpleButton2, EventArgs.Empty)
+        SimpleButton2_Click(SimpleButton2, EventArgs.Empty)
     End Sub
 
     Private Sub btnBarDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBarDisaVer.ItemClick
@@ -357,7 +357,7 @@ Partial Public Class FrmMalKabul
     End Sub
 
     Private Sub btnBarYazdir_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBarYazdir.ItemClick
-        SimpleButton2_Click(PrintButton, EventArgs.Empty)
+        PrintButton_Click(PrintButton, EventArgs.Empty)
     End Sub
 
     Private Sub btnBarIptal_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBarIptal.ItemClick

@@ -9,7 +9,7 @@ Partial Public Class FrmMalKabul
     ''' parameter depot, and any other text clears the depot, so the status strings must match
     ''' exactly after trimming.
     ''' </summary>
-    Private Sub txtdurum_EditValueChanged(sender As Object, e As EventArgs) Handles StatusEdit.EditValueChanged
+    Private Sub StatusEdit_EditValueChanged(sender As Object, e As EventArgs) Handles StatusEdit.EditValueChanged
         Try
             If StatusEdit.Text.Trim = "Kabul" Then
 
@@ -52,7 +52,7 @@ Partial Public Class FrmMalKabul
 
         End Try
     End Sub
-    Private Sub FrmSiparis_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmMalKabul_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             If Bekle = True Then
                 ' While Bekle is set, the form closes only if the user confirms with OK.
@@ -67,7 +67,7 @@ Partial Public Class FrmMalKabul
     Private Sub SimpleButton4_Click(sender As Object, e As EventArgs) Handles SimpleButton4.Click, SimpleButton5.Click, SimpleButton6.Click
         Try
             ' The status comes from the button caption, so the three captions must match the texts
-            ' handled in txtdurum_EditValueChanged.
+            ' handled in StatusEdit_EditValueChanged.
             StatusEdit.Text = TryCast(sender, DevExpress.XtraEditors.SimpleButton).Text.Trim
         Catch ex As Exception
 
@@ -134,16 +134,16 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
             ' The order is read from the focused grid row, so callers must focus the row before
             ' calling this method.
             Komut.Parameters.AddWithValue("@SiparisTakipNo", GridViewBekleyenSiparis.GetFocusedRowCellValue("SIPHARTAKIPNO").ToString.Trim)
-            Dim DtSiparis = Komut.ExecuteReader
-            If DtSiparis.Read Then
-                txtStkKod.Text = DtSiparis!SIPHARSTKKOD.ToString.Trim
-                txtStkCinsi.Text = DtSiparis!SIPHARSTKCINS.ToString
-                txtStkBirim.Text = DtSiparis!SIPHARSTKBRM.ToString
-                txtTakipNo.Text = DtSiparis!SIPHARTAKIPNO.ToString
-                txtRafKodu.Text = DtSiparis!STKRAFKODU.ToString.Trim
-                txtSonrakiDepo.Text = DtSiparis!SONRAKIDEPO.ToString.Trim
-                txtmuhasebekodu.Text = DtSiparis!URTROTAMUHKOD.ToString.Trim
-                DonusumOranlariniYukle(DtSiparis)
+            Dim DrSiparis = Komut.ExecuteReader
+            If DrSiparis.Read Then
+                txtStkKod.Text = DrSiparis!SIPHARSTKKOD.ToString.Trim
+                txtStkCinsi.Text = DrSiparis!SIPHARSTKCINS.ToString
+                txtStkBirim.Text = DrSiparis!SIPHARSTKBRM.ToString
+                txtTakipNo.Text = DrSiparis!SIPHARTAKIPNO.ToString
+                txtRafKodu.Text = DrSiparis!STKRAFKODU.ToString.Trim
+                txtSonrakiDepo.Text = DrSiparis!SONRAKIDEPO.ToString.Trim
+                txtmuhasebekodu.Text = DrSiparis!URTROTAMUHKOD.ToString.Trim
+                DonusumOranlariniYukle(DrSiparis)
                 GelenMiktarBasliklariniGuncelle(txtStkBirim.Text, txtBirim2.Text)
                 IkinciBirimAlanlariniGuncelle(txtBirim2.Text.Trim <> "")
 
@@ -162,7 +162,7 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
                 ' delivered plate count reaches the ordered count. The reader and connection are
                 ' closed first, and the flag is cleared so Yeni restores it to False.
                 If PlakaKgAdKontrolu() AndAlso SiparisMiktar2 > 0 AndAlso (Not PlakaOturumuAktif OrElse PlakaOturumTakipNo <> txtTakipNo.Text.Trim) AndAlso TeslimAlinanPlakaAdedi(txtTakipNo.Text) >= SiparisMiktar2 Then
-                    DtSiparis.Close()
+                    DrSiparis.Close()
                     If Baglan.State = 1 Then Baglan.Close()
                     IsCalculatingMiktar = False
                     Yeni(True)
@@ -208,14 +208,14 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
                 MiktarKilidiniGuncelle(False)
 
 
-                txtEnNormal.EditValue = BoyutsalEditDegeri(OkuyucuAlan(DtSiparis, "SIPHAREBTEN"))
-                txtBoyNormal.EditValue = BoyutsalEditDegeri(OkuyucuAlan(DtSiparis, "SIPHAREBTBOY"))
-                txtKalinlikNormal.EditValue = BoyutsalEditDegeri(OkuyucuAlan(DtSiparis, "SIPHAREBTYUK"))
+                txtEnNormal.EditValue = BoyutsalEditDegeri(OkuyucuAlan(DrSiparis, "SIPHAREBTEN"))
+                txtBoyNormal.EditValue = BoyutsalEditDegeri(OkuyucuAlan(DrSiparis, "SIPHAREBTBOY"))
+                txtKalinlikNormal.EditValue = BoyutsalEditDegeri(OkuyucuAlan(DrSiparis, "SIPHAREBTYUK"))
 
                 ' The reader must be closed before ManageUrt runs, because it uses the same
                 ' command and connection, and a connection without MARS allows only one open
                 ' reader.
-                DtSiparis.Close()
+                DrSiparis.Close()
                 If Islemler.Config(0).MdlUretimIsEmri = True Then
                     Dim AcikIsEmirMiktari As Integer = Convert.ToInt32(ManageUrt.AcikIsEmriMiktari(txtTakipNo.Text))
                     ' Any open work-order quantity above zero marks the line as work-order

@@ -483,11 +483,11 @@ Partial Public Class FrmMalKabul
 
                         ' The sum of received lines (AKFLAG=2). With GROUP BY, no matching
                         ' rows returns Nothing, which converts to 0.
-                        Dim MiktarTalep As Decimal = mCom.ExecuteScalar
+                        Dim MiktarTeslim As Decimal = mCom.ExecuteScalar
                         ' The lines for this save are not in SIPHAR yet, because the order is
                         ' created after this loop, so the current grid quantity is added by
                         ' hand.
-                        MiktarTalep += CDec(GridViewTeslimAlinan.GetRowCellValue(i, "SIPHARMIKTAR").ToString.Trim)
+                        MiktarTeslim += CDec(GridViewTeslimAlinan.GetRowCellValue(i, "SIPHARMIKTAR").ToString.Trim)
 
                         mCom.CommandText =
                             "SELECT SUM(SIPHARMIKTAR) AS SIPHARMIKTAR " & "FROM " & Islemler.SirketName & "..SIPHAR " &
@@ -499,17 +499,17 @@ Partial Public Class FrmMalKabul
                         Dim MiktarSiparis As Decimal = mCom.ExecuteScalar
                         mCom.CommandText = "SELECT TALID,TALMIKTAR FROM " & Islemler.SirketName & "..SATTALEP " &
                                            "WHERE TALTAKIPNO=@TakipNo"
-                        Dim ReslT As New DataTable
-                        Dim ResltA As New SqlDataAdapter(mCom)
-                        ResltA.Fill(ReslT)
+                        Dim TalepText As New DataTable
+                        Dim TalepA As New SqlDataAdapter(mCom)
+                        TalepA.Fill(TalepText)
                         mCom.Parameters.Clear()
                         ' The acceptance activity is logged only when the received total
                         ' exactly equals the ordered total and a purchase request exists for
                         ' the tracking number. Only the first request's TALID is used.
-                        If MiktarTalep = MiktarSiparis And ReslT.Rows.Count > 0 Then
+                        If MiktarTeslim = MiktarSiparis And TalepText.Rows.Count > 0 Then
                             Dim mSatinAlma As New ObredexCommon.Obredex.Satinalma.ISatinAlma(Islemler.KulKod, Islemler.KulAdi)
                             Dim Manage As New ObredexCommon.Obredex.Data.PrileZo.Manage.ManegeSatinalma(mCom, Islemler.MasterName, Islemler.KulKod, mSatinAlma)
-                            Manage.GetAktiviteKayit(mCom, Islemler.SirketName, 0, 0, ReslT(0)("TALID"), "", "", "", rw("SIPHARTAKIPNO").ToString, ObredexCommon.Obredex.Enums.SatinAlmaTalepleri.Kabul)
+                            Manage.GetAktiviteKayit(mCom, Islemler.SirketName, 0, 0, TalepText(0)("TALID"), "", "", "", rw("SIPHARTAKIPNO").ToString, ObredexCommon.Obredex.Enums.SatinAlmaTalepleri.Kabul)
                         End If
 
                         Dim IsEmriTakipNo As String = rw("SIPHARTAKIPNO").ToString
@@ -804,7 +804,7 @@ Partial Public Class FrmMalKabul
                 Else
 
                     ' Önce fiş başlığı güncelleniyor
-                    Using komYeniMalKabul As New SqlCommand(
+                    Using komMalKabulGuncelle As New SqlCommand(
                         "UPDATE " & Islemler.SirketName & "..TMALFIS_KABUL " &
                         "SET MALFISTAR=@Tarih,MALFISIRSTAR=@Tarih,MALFISIRSNO=@IrsNo," &
                         "MALFISCARKOD=@CarKod,MALFISCARUNVAN=@CarUnvan," &
@@ -813,42 +813,42 @@ Partial Public Class FrmMalKabul
                         "WHERE MALFISID=@FisId",
                         Baglan, tran)
 
-                        komYeniMalKabul.Parameters.AddWithValue("@Tarih",
+                        komMalKabulGuncelle.Parameters.AddWithValue("@Tarih",
                                                     mMalKabul.MALFISTAR)
-                        komYeniMalKabul.Parameters.AddWithValue("@IrsNo",
+                        komMalKabulGuncelle.Parameters.AddWithValue("@IrsNo",
                                                     mMalKabul.MALFISIRSNO)
-                        komYeniMalKabul.Parameters.AddWithValue("@CarKod",
+                        komMalKabulGuncelle.Parameters.AddWithValue("@CarKod",
                                                     mMalKabul.MALFISCARKOD)
-                        komYeniMalKabul.Parameters.AddWithValue("@CarUnvan",
+                        komMalKabulGuncelle.Parameters.AddWithValue("@CarUnvan",
                                                     mMalKabul.MALFISCARUNVAN)
-                        komYeniMalKabul.Parameters.AddWithValue("@TeslimEden",
+                        komMalKabulGuncelle.Parameters.AddWithValue("@TeslimEden",
                                                     mMalKabul.MALFISTSLMEDEN)
-                        komYeniMalKabul.Parameters.AddWithValue("@TeslimAlan",
+                        komMalKabulGuncelle.Parameters.AddWithValue("@TeslimAlan",
                                                     mMalKabul.MALFISTSLMALAN)
-                        komYeniMalKabul.Parameters.AddWithValue("@SonTarih",
+                        komMalKabulGuncelle.Parameters.AddWithValue("@SonTarih",
                                                     mMalKabul.MALFISSONTAR)
-                        komYeniMalKabul.Parameters.AddWithValue("@KulKod",
+                        komMalKabulGuncelle.Parameters.AddWithValue("@KulKod",
                                                     mMalKabul.MALFISSONKULKOD)
-                        komYeniMalKabul.Parameters.Add(
+                        komMalKabulGuncelle.Parameters.Add(
                             "@FisId",
                             SqlDbType.Int).Value =
                             islemFisId
 
                         ' Exactly one header row must match. Zero rows means the receipt no
                         ' longer exists, and the save rolls back.
-                        If Not komYeniMalKabul.ExecuteNonQuery() = 1 Then
+                        If Not komMalKabulGuncelle.ExecuteNonQuery() = 1 Then
                             Throw New InvalidOperationException(
                                 "Güncellenecek mal kabul fişi bulunamadı.")
                         End If
 
                         ' Eski hareketler siliniyor
-                        komYeniMalKabul.CommandText =
+                        komMalKabulGuncelle.CommandText =
                             "DELETE FROM " & Islemler.SirketName &
                             "..TMALHAR_KABUL WHERE MALFISID=@FisId"
 
                         ' All old lines are deleted, so the lines inserted next are the
                         ' complete new set. No line from an earlier save is kept.
-                        komYeniMalKabul.ExecuteNonQuery()
+                        komMalKabulGuncelle.ExecuteNonQuery()
                     End Using
 
                     ' Yeni hareketler ekleniyor

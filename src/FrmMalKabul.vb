@@ -418,9 +418,9 @@ AND ADRMODUL=2"
 
         ' Quotes are doubled because the tracking number is written directly into the SQL text.
         Dim takipNo As String = siparisSatiri("SIPHARTAKIPNO").ToString.Replace("'", "''")
-        Dim fisOturumComKg As Decimal = SqlDecimalDegeri(komut, $"SELECT ISNULL(SUM(SIPHARMIKTAR2),0) FROM {Islemler.SirketName}..SIPHAR WHERE SIPHARAKFLAG='2' AND SIPHARGCFLAG='1' AND SIPHARTAKIPNO='{takipNo}'")
+        Dim kayitliMiktar2 As Decimal = SqlDecimalDegeri(komut, $"SELECT ISNULL(SUM(SIPHARMIKTAR2),0) FROM {Islemler.SirketName}..SIPHAR WHERE SIPHARAKFLAG='2' AND SIPHARGCFLAG='1' AND SIPHARTAKIPNO='{takipNo}'")
 
-        If fisOturumComKg + oturumKabulMiktar2 + kabulMiktar2 < sipMiktar2 Then Return kabulMiktar
+        If kayitliMiktar2 + oturumKabulMiktar2 + kabulMiktar2 < sipMiktar2 Then Return kabulMiktar
         Dim kalanMiktar As Decimal = DegerDecimal(siparisSatiri("SIPHARKALMIKTAR"))
         ' A non-positive remaining quantity falls back to the accepted quantity.
         Return If(kalanMiktar > 0D, kalanMiktar, kabulMiktar)
@@ -457,9 +457,9 @@ AND ADRMODUL=2"
     ''' <summary>
     ''' An empty unit gives the default caption. With gelen set, "KG" becomes "Gelen KG".
     ''' </summary>
-    Private Function BirimBasligi(varsayiLanBaslik As String, birim As String, Optional gelen As Boolean = False) As String
+    Private Function BirimBasligi(varsayilanBaslik As String, birim As String, Optional gelen As Boolean = False) As String
         birim = If(birim, "").Trim
-        If birim = "" Then Return varsayiLanBaslik
+        If birim = "" Then Return varsayilanBaslik
         Return If(gelen, "Gelen " & birim, birim)
     End Function
 

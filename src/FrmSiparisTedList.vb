@@ -114,7 +114,7 @@ AND SIPFISTIP.SIPFTTESLIMKARSILA=1"
   ''' <summary>
   ''' Clearing the text fires TextChanged, which reloads the list.
   ''' </summary>
-  Private Sub ButtonEdit1_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtAra.ButtonClick
+  Private Sub txtAra_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtAra.ButtonClick
     Try
       txtAra.Text = ""
     Catch ex As Exception
@@ -124,7 +124,7 @@ AND SIPFISTIP.SIPFTTESLIMKARSILA=1"
   ''' <summary>
   ''' Every keystroke reruns both queries.
   ''' </summary>
-  Private Sub ButtonEdit1_TextChanged(sender As Object, e As EventArgs) Handles txtAra.TextChanged
+  Private Sub txtAra_TextChanged(sender As Object, e As EventArgs) Handles txtAra.TextChanged
     Try
       Liste()
     Catch ex As Exception
