@@ -84,8 +84,8 @@ Partial Public Class FrmMalKabul
                 ElseIf StatusEdit.Text = "Şartlı Kabul" Then
                     txtDepo.Text = _depokod
                 End If
-                Cmd.CommandText = "SELECT TOP 1 SIPHARACIKLAMA1 FROM SIPHAR " & Chr(13) & Chr(10) &
-                "WHERE SIPHARTAKIPNO=@TakipNo AND SIPHARGCFLAG='" & 1 & "' AND SIPHARAKFLAG='" & 1 & "'"
+                Cmd.CommandText = "SELECT TOP 1 SIPHARACIKLAMA1 FROM SIPHAR " & vbCrLf &
+                "WHERE SIPHARTAKIPNO=@TakipNo AND SIPHARGCFLAG='1' AND SIPHARAKFLAG='1'"
                 _aciklama = CStr(Cmd.ExecuteScalar())
                 _aciklama += "-" & StatusEdit.Text
             ElseIf _grupkodlari <> "" Then
@@ -146,7 +146,7 @@ Partial Public Class FrmMalKabul
             ' when no certificate applies.
             AktifSertifikaPartiNo = If(_sertifikaVar, _partino, "")
             ' Per-unit kilograms are sent only for plate receipts, otherwise 0.
-            Teslim(_cariunvan, txtTakipNo.Text.ToString, _partino, txtStkKod.Text.ToString, txtStkCinsi.Text.ToString, txtStkBirim.Text.ToString, txtBirim2.Text.ToString, KabulMiktariDegeri(), CDec(txtMiktar2.EditValue), txtaciklama.Text.ToString, StatusEdit.Text.ToString, GorselKontrolMetni(), txtBarKod.Text.Trim, txtDepo.Text.Trim, txtRafKodu.Text.Trim, txtSonrakiDepo.Text.Trim, txtmuhasebekodu.Text.Trim, _sertifikaNo, chkIsEmri.Checked, _aciklama, If(_plakaKabul, GelenBirimKg, 0D))
+            Teslim(_cariunvan, txtTakipNo.Text, _partino, txtStkKod.Text, txtStkCinsi.Text, txtStkBirim.Text, txtBirim2.Text, KabulMiktariDegeri(), CDec(txtMiktar2.EditValue), txtaciklama.Text, StatusEdit.Text, GorselKontrolMetni(), txtBarKod.Text.Trim, txtDepo.Text.Trim, txtRafKodu.Text.Trim, txtSonrakiDepo.Text.Trim, txtmuhasebekodu.Text.Trim, _sertifikaNo, chkIsEmri.Checked, _aciklama, If(_plakaKabul, GelenBirimKg, 0D))
 
             If _plakaKabul Then
                 PlakaOturumuKabulSonrasiGuncelle(_plakaKabulMiktari)

@@ -15,8 +15,6 @@ Imports System.Drawing.Text
 Partial Public Class FrmMalKabul
     Inherits DevExpress.XtraEditors.XtraForm
 
-    'Windows Form Tasarımcısı için gerekli
-
     Private Sub txtAdresTip_EditValueChanged(sender As Object, e As EventArgs) Handles txtAdresTip.EditValueChanged
         Try
             If AdrBekle = True Then Exit Sub
@@ -33,7 +31,7 @@ Partial Public Class FrmMalKabul
             Baglan.Open()
             Dim Cmd As New SqlClient.SqlCommand
             Cmd.Connection = Baglan
-            Cmd.CommandText = "SELECT TOP 1 * FROM ADRESLER WHERE ADRMODUL='" + CStr(2) + "' AND ADRKONU=1 AND ADRTIP=1 AND ADRKOD1=@CarKod AND ADRITEMNO='" + CStr(_AdrNo) + "'"
+            Cmd.CommandText = "SELECT TOP 1 * FROM ADRESLER WHERE ADRMODUL='2' AND ADRKONU=1 AND ADRTIP=1 AND ADRKOD1=@CarKod AND ADRITEMNO='" + CStr(_AdrNo) + "'"
             ' A Nothing supplier code is sent as an empty string, so the parameter always has a
             ' value.
             Cmd.Parameters.AddWithValue("@CarKod", If(_Carkod, ""))
@@ -78,7 +76,7 @@ Partial Public Class FrmMalKabul
         Try
             ' Printing needs a reference number. The bar button follows the form button so both
             ' stay enabled or disabled together.
-            PrintButton.Enabled = If(txtRefNo.Text.Trim() = "", False, True)
+            PrintButton.Enabled = txtRefNo.Text.Trim() <> ""
             btnBarYazdir.Enabled = PrintButton.Enabled
         Catch ex As Exception
 
@@ -95,10 +93,7 @@ Partial Public Class FrmMalKabul
 
                 ' Rows with a positive BIRIMKG are left out of the delivered totals, so plate-mode
                 ' rows never count toward SIPHARTESMIKTAR.
-                Dim skipRow = row IsNot Nothing AndAlso DegerDecimal(row("BIRIMKG")) > 0
-                If skipRow Then
-                    Continue For
-                End If
+                If row IsNot Nothing AndAlso DegerDecimal(row("BIRIMKG")) > 0 Then Continue For
 
                 Dim sipTakipNo = GridViewTeslimAlinan.GetRowCellValue(idx, "SIPHARTAKIPNO").ToString()
                 Dim toplam As Decimal = 0D
@@ -275,9 +270,7 @@ Partial Public Class FrmMalKabul
         Try
             ' BeginInvoke queues the reload, so it runs only after the DragDrop handler has
             ' returned.
-            BeginInvoke(DirectCast(Sub()
-                                       SertifikaDokumanlariniYukle(True, "")
-                                   End Sub, MethodInvoker))
+            BeginInvoke(New MethodInvoker(Sub() SertifikaDokumanlariniYukle(True, "")))
         Catch ex As Exception
         End Try
     End Sub

@@ -85,13 +85,11 @@ Partial Public Class FrmMalKabul
 
     Public Sub TakipGetir(TakipNo As String)
         Try
-            ' State 1 is ConnectionState.Open. Closing first lets every call start on a freshly
-            ' opened connection.
-            If Baglan.State = 1 Then Baglan.Close()
+            ' Closing first lets every call start on a freshly opened connection.
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim Komut As New SqlClient.SqlCommand
             Komut.Connection = Baglan
-            Dim Kaynak As String = ""
             Dim ManageUrt As New Obredex.Data.Eta.Manage.ManageUretim(Komut, Islemler.MasterName, Islemler.KulKod, Islemler.SirketName)
             ' SONRAKIDEPO takes the warehouse of the linked work-order line. Without one, it falls
             ' back to the newest request line for the same stock that still has an outstanding
@@ -163,7 +161,7 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
                 ' closed first, and the flag is cleared so Yeni restores it to False.
                 If PlakaKgAdKontrolu() AndAlso SiparisMiktar2 > 0 AndAlso (Not PlakaOturumuAktif OrElse PlakaOturumTakipNo <> txtTakipNo.Text.Trim) AndAlso TeslimAlinanPlakaAdedi(txtTakipNo.Text) >= SiparisMiktar2 Then
                     DrSiparis.Close()
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     IsCalculatingMiktar = False
                     Yeni(True)
                     Msg.Mesaj("Yetersiz miktar. Bu siparişin plaka adedi teslim alınan satırlarda tamamlanmış.", True)
@@ -231,9 +229,9 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
 
             End If
 
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             IsCalculatingMiktar = False
             Msg.Hata(ex)
         End Try
@@ -254,10 +252,9 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
 
     Private Sub txtBarKod_KeyDown(sender As Object, e As KeyEventArgs) Handles txtQrKod.KeyDown, txtBarKod.KeyDown
         Try
-            ' Key code 13 is Enter.
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 If txtBarKod.Text.Trim <> "" Then
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
                     Dim Komut As New SqlClient.SqlCommand
                     Komut.Connection = Baglan
@@ -285,7 +282,7 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
                         End If
                     End If
 
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
                     If Sonuc <> "" Then
                         ' The first grid row with this stock code and a remaining quantity above
@@ -311,7 +308,7 @@ WHERE SIPHARTAKIPNO=@SiparisTakipNo"
 
             End If
         Catch ex As Exception
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub

@@ -16,8 +16,8 @@ Partial Public Class FrmMalKabul
     ''' when a second unit exists.
     ''' </summary>
     Private Sub GelenMiktarBasliklariniGuncelle(Optional ByVal birim1 As String = "", Optional ByVal birim2 As String = "")
-        birim1 = (If(birim1, "")).Trim()
-        birim2 = (If(birim2, "")).Trim()
+        birim1 = If(birim1, "").Trim()
+        birim2 = If(birim2, "").Trim()
         If birim1 = "" Then birim1 = txtStkBirim.Text
         If birim2 = "" Then birim2 = txtBirim2.Text
 
@@ -166,10 +166,6 @@ Partial Public Class FrmMalKabul
     End Sub
 
     Private Function KabulMiktariDegeri() As Decimal
-        If PlakaKabulModu() Then
-            Return DegerDecimal(txtmiktar.EditValue)
-        End If
-
         Return DegerDecimal(txtmiktar.EditValue)
     End Function
 
@@ -195,7 +191,7 @@ Partial Public Class FrmMalKabul
 
     Private Function BirimDegeri(ByVal deger As String) As String
         ' Dots and spaces are dropped, so "Kg." and "K G" both compare as "KG".
-        Return (If(deger, "")).Trim().ToUpperInvariant().Replace(".", "").Replace(" ", "")
+        Return If(deger, "").Trim().ToUpperInvariant().Replace(".", "").Replace(" ", "")
     End Function
 
     Private Function KgBirimiMi(ByVal deger As String) As Boolean
@@ -411,7 +407,7 @@ Partial Public Class FrmMalKabul
         ' text, because identifiers cannot be parameters.
         komut.CommandText = "IF NOT EXISTS (SELECT 1 FROM " & SirketName & "..PARTI WHERE PARTIKOD=@PARTIKOD) " &
             "INSERT INTO " & SirketName & "..PARTI(PARTIKOD,PARTIACIKLAMA,PARTIKAYPROG,PARTIKAYKOD,PARTICALFLAG,PARTIEBTEN,PARTIEBTBOY,PARTIEBTYUK) " &
-            "VALUES(@PARTIKOD,@PARTIACIKLAMA,'" & CStr(1) & "',@PARTIKAYKOD,'1',@PARTIEBTEN,@PARTIEBTBOY,@PARTIEBTYUK)"
+            "VALUES(@PARTIKOD,@PARTIACIKLAMA,'1',@PARTIKAYKOD,'1',@PARTIEBTEN,@PARTIEBTBOY,@PARTIEBTYUK)"
         komut.Parameters.AddWithValue("@PARTIKOD", partiNo)
         komut.Parameters.AddWithValue("@PARTIACIKLAMA", partiAciklama.Trim())
         komut.Parameters.AddWithValue("@PARTIKAYKOD", stokKodu.Trim())

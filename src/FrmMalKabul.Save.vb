@@ -112,11 +112,7 @@ Partial Public Class FrmMalKabul
             ' stored as HAZKOD and TSLMALAN.
             If txtTeslimAlan.EditValue Is Nothing Then txtTeslimAlan.EditValue = Islemler.KulKod
             ' This is the last confirmation; every write below happens only after OK.
-            Dim c As DialogResult = Msg.Sor(Msg.AskSave, False)
-            If c = DialogResult.OK Then
-            Else
-                Exit Sub
-            End If
+            If Msg.Sor(Msg.AskSave, False) <> DialogResult.OK Then Exit Sub
             ' The connection is reopened before the transaction starts. From here on, every
             ' read and write through mCom runs inside tran, including the manager classes that
             ' receive mCom.
@@ -157,7 +153,7 @@ Partial Public Class FrmMalKabul
 
                 For i = 0 To GridViewTeslimAlinan.DataRowCount - 1
 
-                    Dim mSiparisDepoKod = GridViewTeslimAlinan.GetRowCellValue(i, "SIPHARDEPOKOD").ToString.ToString
+                    Dim mSiparisDepoKod = GridViewTeslimAlinan.GetRowCellValue(i, "SIPHARDEPOKOD").ToString
                     Dim mSiparisStkKod As String = GridViewTeslimAlinan.GetRowCellValue(i, "SIPHARSTKKOD").ToString.Trim
                     Dim mSiparisStkCins As String = GridViewTeslimAlinan.GetRowCellValue(i, "SIPHARSTKCINS").ToString.Trim
                     Dim mSiparisTakipNo As String = GridViewTeslimAlinan.GetRowCellValue(i, "SIPHARTAKIPNO").ToString.Trim
@@ -180,9 +176,7 @@ Partial Public Class FrmMalKabul
 
                     If Not mIsEmri Then
                         PartiKaydet(mCom, mPartiNo, mSiparisStkCins, mSiparisStkKod, CDec(drTeslim("PARTIEBTEN")), CDec(drTeslim("PARTIEBTBOY")), CDec(drTeslim("PARTIEBTYUK")))
-                    End If
 
-                    If Not mIsEmri Then
                         ' A serial record also needs a non-empty batch number, even when the
                         ' table exists.
                         If mSeriVar AndAlso mPartiNo <> "" Then
