@@ -1,4 +1,4 @@
-''' <summary>The receipt screen opens and loads (jobs 6, 7, 20).</summary>
+''' <summary>The receipt screen opens and loads.</summary>
 Public Class FrmMalKabulAcilisTests
     Inherits FormTesti
 

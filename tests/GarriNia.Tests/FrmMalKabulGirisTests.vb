@@ -1,6 +1,6 @@
 Imports DevExpress.LookAndFeel
 
-''' <summary>Entering receipt lines on the receipt screen (jobs 8–14, 18, 19).</summary>
+''' <summary>Entering receipt lines on the receipt screen.</summary>
 Public Class FrmMalKabulGirisTests
     Inherits FormTesti
 

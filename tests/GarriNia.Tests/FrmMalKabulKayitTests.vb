@@ -1,4 +1,4 @@
-''' <summary>Saving a goods receipt (job 15).</summary>
+''' <summary>Saving a goods receipt.</summary>
 Public Class FrmMalKabulKayitTests
     Inherits FormTesti
 

@@ -1,4 +1,4 @@
-''' <summary>The start screen: the suppliers with open order lines (jobs 1–5).</summary>
+''' <summary>The start screen: the suppliers with open order lines.</summary>
 Public Class FrmSiparisTedListTests
     Inherits FormTesti
 

@@ -1,4 +1,4 @@
-''' <summary>Printing the waybill, labels and the label design (jobs 16, 17, 21, 22).</summary>
+''' <summary>Printing the waybill, labels and the label design.</summary>
 Public Class YazdirmaTests
     Inherits FormTesti
 
